@@ -1,0 +1,10 @@
+Public Class Show_Help
+
+    ''' <summary>
+    ''' No DialogResult is set, so ShowDialog reports Cancel to the caller.
+    ''' </summary>
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.Close()
+
+    End Sub
+End Class
