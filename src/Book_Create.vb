@@ -246,7 +246,7 @@ Public Class Book_Create
             bookFolder.Text = Path.GetDirectoryName(loadBook.FileName)
             ' Example: D:\Games\MyBook\Data\Books\MyBook.book gives the folder
             ' D:\Games\MyBook\Data\Books, and removing "\MyBook\Data\Books" leaves D:\Games.
-            fileSearch = "\" & bookName.Text & "\Data\Books"
+            fileSearch = Path.DirectorySeparatorChar & Path.Combine(bookName.Text, "Data", "Books")
             bookFolder.Text = Replace(bookFolder.Text, fileSearch, "")
             goBFSR = File.OpenText(loadBook.FileName)
 

@@ -184,8 +184,8 @@ Partial Public Class Write_Book
         ' This path must match the one built in addImage1: the same folder layout, with the name
         ' stored in Line01.Text plus ".png". If the text and the copied file no longer match, New
         ' Bitmap throws before any control has been changed.
-        myImage = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & _
-                  Book_Create.bookName.Text & "\" & Line01.Text & ".png"
+        myImage = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & _
+                  Book_Create.bookName.Text & "/" & Line01.Text & ".png"
         ' The freed span is worked out from the copied file's height as it is now, not from
         ' anything stored at insert time. It matches the locked span only while that file is left
         ' unchanged.
@@ -270,7 +270,7 @@ Partial Public Class Write_Book
         ' DeletePermanently bypasses the Recycle Bin, so the removed copy cannot be restored from
         ' there. OnlyErrorDialogs shows a dialog only if the delete fails. The file originally
         ' picked in the dialog is not touched.
-        My.Computer.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
+        FileIO.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
                                           Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
@@ -393,8 +393,8 @@ Partial Public Class Write_Book
         Dim myImage As String
         Dim getSize As Bitmap
 
-        myImage = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & _
-                  Book_Create.bookName.Text & "\" & Line02.Text & ".png"
+        myImage = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & _
+                  Book_Create.bookName.Text & "/" & Line02.Text & ".png"
         getSize = New Bitmap(myImage)
         addImage2.Enabled = True
         removeImage2.Enabled = False
@@ -462,7 +462,7 @@ Partial Public Class Write_Book
         End If
         getSize.Dispose()
         bookSave.Enabled = True
-        My.Computer.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
+        FileIO.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
                                           Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
@@ -580,8 +580,8 @@ Partial Public Class Write_Book
         Dim myImage As String
         Dim getSize As Bitmap
 
-        myImage = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & _
-          Book_Create.bookName.Text & "\" & Line03.Text & ".png"
+        myImage = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & _
+          Book_Create.bookName.Text & "/" & Line03.Text & ".png"
         getSize = New Bitmap(myImage)
         addImage3.Enabled = True
         removeImage3.Enabled = False
@@ -645,7 +645,7 @@ Partial Public Class Write_Book
         End If
         getSize.Dispose()
         bookSave.Enabled = True
-        My.Computer.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
+        FileIO.FileSystem.DeleteFile(myImage, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, _
                                           Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 

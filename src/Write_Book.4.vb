@@ -113,8 +113,8 @@ Partial Public Class Write_Book
     Private Sub removeImage4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage4.Click
         ' The path is rebuilt from the book folder, the book name and the Line04 text, so all
         ' three must still match what they were when the picture was added.
-        Dim destFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text _
-                    & "\" & Line04.Text & ".png"
+        Dim destFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text _
+                    & "/" & Line04.Text & ".png"
         ' Height is read from the copy, not the source, so the unlock range matches the lock range
         ' only while the copy is unchanged since it was added.
         Dim myImg As New Bitmap(destFile)
@@ -179,7 +179,7 @@ Partial Public Class Write_Book
         bookSave.Enabled = True
 
         ' Deletes permanently, bypassing the Recycle Bin; a dialog appears only on error.
-        My.Computer.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addImage5.Click
@@ -270,8 +270,8 @@ Partial Public Class Write_Book
     End Sub
 
     Private Sub removeImage5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage5.Click
-        Dim destFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text _
-                    & "\" & Line05.Text & ".png"
+        Dim destFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text _
+                    & "/" & Line05.Text & ".png"
         Dim myImg As New Bitmap(destFile)
         addImage5.Enabled = True
         removeImage5.Enabled = False
@@ -326,7 +326,7 @@ Partial Public Class Write_Book
         myImg.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addImage6.Click
@@ -413,8 +413,8 @@ Partial Public Class Write_Book
     End Sub
 
     Private Sub removeImage6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage6.Click
-        Dim destFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text _
-                    & "\" & Line06.Text & ".png"
+        Dim destFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text _
+                    & "/" & Line06.Text & ".png"
         Dim myImg As New Bitmap(destFile)
         addImage6.Enabled = True
         removeImage6.Enabled = False
@@ -464,7 +464,7 @@ Partial Public Class Write_Book
         myImg.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addImage7.Click
@@ -547,8 +547,8 @@ Partial Public Class Write_Book
     End Sub
 
     Private Sub removeImage7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage7.Click
-        Dim destFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text _
-                    & "\" & Line07.Text & ".png"
+        Dim destFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text _
+                    & "/" & Line07.Text & ".png"
         Dim myImg As New Bitmap(destFile)
         addImage7.Enabled = True
         removeImage7.Enabled = False
@@ -593,6 +593,6 @@ Partial Public Class Write_Book
         myImg.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(destFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 End Class

@@ -112,7 +112,7 @@ Partial Public Class Write_Book
     Private Sub removeImage8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage8.Click
         ' The stored file is found from Line08.Text alone, which is why the line stays disabled
         ' while the picture is on it. The path must be built before the text is cleared below.
-        Dim theFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line08.Text & ".png"
+        Dim theFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line08.Text & ".png"
         ' The height is read from the copy in the graphics folder, so the lines unlocked below
         ' match the ones locked at add time as long as that file is unchanged. If the file is
         ' missing, this throws before any control is changed.
@@ -164,7 +164,7 @@ Partial Public Class Write_Book
 
         ' The copy is deleted permanently, not moved to the Recycle Bin, and only error dialogs
         ' are shown.
-        My.Computer.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles addImage9.Click
@@ -247,7 +247,7 @@ Partial Public Class Write_Book
 
     Private Sub removeImage9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage9.Click
         ' Built from Line09.Text before it is cleared below; the text is the stored file's name.
-        Dim theFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line09.Text & ".png"
+        Dim theFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line09.Text & ".png"
         Dim myImage = New Bitmap(theFile)
 
         'Enable Line and add Button
@@ -285,7 +285,7 @@ Partial Public Class Write_Book
         myImage.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles addImage10.Click
@@ -364,7 +364,7 @@ Partial Public Class Write_Book
 
     Private Sub removeImage10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage10.Click
         ' Built from Line10.Text before it is cleared below; the text is the stored file's name.
-        Dim theFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line10.Text & ".png"
+        Dim theFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line10.Text & ".png"
         MsgBox(theFile)
         Dim myImage = New Bitmap(theFile)
 
@@ -398,7 +398,7 @@ Partial Public Class Write_Book
         myImage.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles addImage11.Click
@@ -473,7 +473,7 @@ Partial Public Class Write_Book
 
     Private Sub removeImage11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage11.Click
         ' Built from Line11.Text before it is cleared below; the text is the stored file's name.
-        Dim theFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line11.Text & ".png"
+        Dim theFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line11.Text & ".png"
         Dim myImage = New Bitmap(theFile)
 
         'Enable Line and add Button
@@ -501,7 +501,7 @@ Partial Public Class Write_Book
         myImage.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles addImage12.Click
@@ -572,7 +572,7 @@ Partial Public Class Write_Book
 
     Private Sub removeImage12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage12.Click
         ' Built from Line12.Text before it is cleared below; the text is the stored file's name.
-        Dim theFile As String = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line12.Text & ".png"
+        Dim theFile As String = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line12.Text & ".png"
         Dim myImage = New Bitmap(theFile)
 
         'Enable Line and add Button
@@ -595,6 +595,6 @@ Partial Public Class Write_Book
         myImage.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(theFile, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
     End Sub
 End Class

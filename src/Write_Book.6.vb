@@ -67,7 +67,7 @@ Partial Public Class Write_Book
         ' Line13.Text holds the base name of the copied picture, so this path matches the one
         ' built when it was added. It stays right only while Line13 is disabled and cannot be
         ' edited.
-        myFile = Book_Create.bookFolder.Text + "\" + Book_Create.bookName.Text + "\Graphics\Pictures\Books\" + Book_Create.bookName.Text + "\" + Line13.Text + ".png"
+        myFile = Book_Create.bookFolder.Text + "/" + Book_Create.bookName.Text + "/Graphics/Pictures/Books/" + Book_Create.bookName.Text + "/" + Line13.Text + ".png"
         Dim myImage As New Bitmap(myFile)
 
         addImage13.Enabled = True
@@ -87,7 +87,7 @@ Partial Public Class Write_Book
 
         ' The Bitmap is disposed before the delete because a Bitmap made from a file keeps that
         ' file locked while it lives.
-        My.Computer.FileSystem.DeleteFile(myFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(myFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     Private Sub addImage14_Click(sender As System.Object, e As System.EventArgs) Handles addImage14.Click
@@ -138,7 +138,7 @@ Partial Public Class Write_Book
 
     Private Sub removeImage14_Click(sender As System.Object, e As System.EventArgs) Handles removeImage14.Click
         Dim myFile As String
-        myFile = Book_Create.bookFolder.Text + "\" + Book_Create.bookName.Text + "\Graphics\Pictures\Books\" + Book_Create.bookName.Text + "\" + Line14.Text + ".png"
+        myFile = Book_Create.bookFolder.Text + "/" + Book_Create.bookName.Text + "/Graphics/Pictures/Books/" + Book_Create.bookName.Text + "/" + Line14.Text + ".png"
         Dim myImage As New Bitmap(myFile)
 
         addImage14.Enabled = True
@@ -148,7 +148,7 @@ Partial Public Class Write_Book
         myImage.Dispose()
         bookSave.Enabled = True
 
-        My.Computer.FileSystem.DeleteFile(myFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        FileIO.FileSystem.DeleteFile(myFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
     End Sub
 
     ''' <summary>

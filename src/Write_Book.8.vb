@@ -310,7 +310,7 @@ Partial Public Class Write_Book
             ' The whole line text, prefix included, is the picture's file name without ".png".
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line01.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line01.Text & ".png"
                 ' Example: bookFolder "Work", bookName "Tale", line "bi_cat" gives
                 ' Work\Tale\Graphics\Pictures\Books\Tale\bi_cat.png. The book name appears twice
                 ' in the path.
@@ -399,7 +399,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line02.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line02.Text & ".png"
                 ' Path built as in Check_Line01, with Line02's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)
@@ -477,7 +477,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line03.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line03.Text & ".png"
                 ' Path built as in Check_Line01, with Line03's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)
@@ -551,7 +551,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line04.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line04.Text & ".png"
                 ' Path built as in Check_Line01, with Line04's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)
@@ -621,7 +621,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line05.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line05.Text & ".png"
                 ' Path built as in Check_Line01, with Line05's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)
@@ -687,7 +687,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line06.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line06.Text & ".png"
                 ' Path built as in Check_Line01, with Line06's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)
@@ -749,7 +749,7 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\" & "Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line07.Text & ".png"
+                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line07.Text & ".png"
                 ' Path built as in Check_Line01, with Line07's text as the file name.
                 If File.Exists(b) Then
                     imgPict = New Bitmap(b)

@@ -22,7 +22,7 @@ Partial Public Class Write_Book
                 ' Example: folder "F", book "Tale" and text "bi_map" give
                 ' F\Tale\Graphics\Pictures\Books\Tale\bi_map.png. The book name appears twice in
                 ' the path.
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line08.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line08.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage8.Enabled = True
@@ -80,7 +80,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line09.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line09.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage9.Enabled = True
@@ -128,7 +128,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line10.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line10.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage10.Enabled = True
@@ -170,7 +170,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line11.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line11.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage11.Enabled = True
@@ -208,7 +208,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line12.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line12.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage12.Enabled = True
@@ -243,7 +243,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line13.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line13.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage13.Enabled = True
@@ -278,7 +278,7 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\" & Line14.Text & ".png"
+                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line14.Text & ".png"
                 If IO.File.Exists(bookName) Then
                     Dim myBitmap As New System.Drawing.Bitmap(bookName)
                     removeImage14.Enabled = True
