@@ -191,6 +191,7 @@ Public Class Book_Create
                     ' With no image, the line holds a single space so that the line count stays
                     ' the same.
                     bookFile.Insert(bookFile.Length, " " & cr)
+                    bookImage.Text = " "
                 Else
                     bookFrom = bookImage.Text
                     ' Example: "c:\art\cover.png" with the name "MyBook" is copied to
