@@ -73,23 +73,12 @@ Public Class BookCreateTests
         Dim cover As String = Png(folder, "Cover", 40, 40)
         Run(Sub()
                 Start()
-                Dim create = App.Book_Create
-                Answer(Choose(folder & "/Tale"))
-                create.fileBrowse.PerformClick()
-                create.typeScroll.PerformClick()
-                create.bookNote.Text = "my note"
-                create.bookTitle.Text = "The Title"
-                create.bookAuthor.Text = "An Author"
-                Answer(Choose(cover), Press("Yes"))
-                create.imageBrowse.PerformClick()
-                Answer(Note())
-                create.bookCreate.PerformClick()
-
+                CreateBook(folder, "Tale", "Scroll", cover)
                 Assert.Contains("ready to start writing", Messages.Single())
                 Dim book As String = folder & "/Tale/Data/Books/Tale.book"
-                Assert.Equal({"my note", "The Title", "An Author", "bi_cover", "Scroll"}, File.ReadAllLines(book).Take(5))
+                Assert.Equal({"A note", "A Title", "An Author", "bi_cover", "Scroll"}, File.ReadAllLines(book).Take(5))
                 Assert.True(File.Exists(folder & "/Tale/Graphics/Pictures/Books/Tale/bi_cover.png"))
-                Assert.False(create.Visible)
+                Assert.False(App.Book_Create.Visible)
                 Assert.True(App.Write_Book.Visible)
                 Assert.Equal(95, App.Write_Book.Line14.MaxLength)
                 Assert.Equal("(54)", App.Write_Book.lineLength14.Text)

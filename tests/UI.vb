@@ -14,7 +14,8 @@ Module UI
     Private ReadOnly work As New BlockingCollection(Of Action)
     Private ReadOnly answers As New Queue(Of Action(Of Form))
     Private ticker As System.Windows.Forms.Timer
-    Private closing As Form
+    ''' <summary>The dialogs answered and still open.</summary>
+    Private ReadOnly answered As New HashSet(Of Form)
     Private unexpected As String
 
     ''' <summary>The text of each message box the program showed, in order.</summary>
@@ -104,12 +105,9 @@ Module UI
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        If closing IsNot Nothing AndAlso closing.Visible Then Return
-        closing = Nothing
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If dialog Is Nothing Then Return
-        closing = dialog
-        AddHandler dialog.FormClosed, Sub() closing = Nothing
+        If dialog Is Nothing OrElse Not answered.Add(dialog) Then Return
+        AddHandler dialog.VisibleChanged, Sub() If Not dialog.Visible Then answered.Remove(dialog)
         If answers.Count = 0 Then
             unexpected = "unexpected dialog: " & dialog.Text & " " & MessageText(dialog)
             dialog.BeginInvoke(New Action(AddressOf dialog.Close))
@@ -149,13 +147,36 @@ Module UI
                End Sub
     End Function
 
-    ''' <summary>Sets fields of the dialog, then presses the button with this text.</summary>
-    Function Fill(Of T As Form)(fields As Action(Of T), text As String) As Action(Of Form)
-        Return Sub(dialog)
-                   fields(CType(dialog, T))
-                   Click(FindButton(dialog, text))
-               End Sub
+    ''' <summary>
+    ''' Does what a user does in the dialog: sets its fields, presses its buttons. Each showing of a
+    ''' dialog is answered once, so a dialog opened from it is answered by the next handler.
+    ''' </summary>
+    Function Act(Of T As Form)(steps As Action(Of T)) As Action(Of Form)
+        Return Sub(dialog) dialog.BeginInvoke(New Action(Sub() steps(CType(dialog, T))))
     End Function
+
+    ''' <summary>Makes a book on the Create Book window as a user would, which opens the editor.</summary>
+    Sub CreateBook(folder As String, name As String, Optional type As String = "Book", Optional cover As String = Nothing)
+        Dim create = App.Book_Create
+        Answer(Choose(folder & "/" & name))
+        create.fileBrowse.PerformClick()
+        CType(create.Controls.Find("type" & type, True)(0), RadioButton).PerformClick()
+        create.bookNote.Text = "A note"
+        create.bookTitle.Text = "A Title"
+        create.bookAuthor.Text = "An Author"
+        If cover IsNot Nothing Then
+            Answer(Choose(cover), Press("Yes"))
+            create.imageBrowse.PerformClick()
+        End If
+        Answer(Note())
+        create.bookCreate.PerformClick()
+    End Sub
+
+    ''' <summary>Types the text into the box.</summary>
+    Sub Write(box As TextBox, text As String)
+        box.Text = text
+        KeyUp(box)
+    End Sub
 
     ''' <summary>A key released in the box, as typing raises it.</summary>
     Sub KeyUp(box As TextBox)
@@ -180,9 +201,9 @@ Module UI
         Return file
     End Function
 
-    ''' <summary>The lines of a text file as the program wrote them.</summary>
-    Function Lines(file As String) As String()
-        Return IO.File.ReadAllText(file).Split({vbCrLf}, StringSplitOptions.None)
+    ''' <summary>The editor's control with this name, such as Line03 or addImage3.</summary>
+    Function Editor(Of T As Control)(name As String) As T
+        Return CType(App.Write_Book.Controls.Find(name, True)(0), T)
     End Function
 
     Private Function MessageText(dialog As Form) As String

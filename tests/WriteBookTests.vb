@@ -1,0 +1,174 @@
+Imports System.IO
+
+''' <summary>The jobs of the editor, Write_Book, on books made in the test.</summary>
+Public Class WriteBookTests
+
+    Private Shared Function Locked(lineNumbers As IEnumerable(Of Integer)) As Boolean()
+        Return lineNumbers.Select(Function(n) Not Editor(Of TextBox)("Line" & n.ToString("00")).Enabled).ToArray()
+    End Function
+
+    <Fact>
+    Sub LoadRestoresTheBookAndItsFirstPage()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale", "Scroll")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "page one")
+                Write(editor.Line03, "third line")
+                editor.addPage.PerformClick()
+                Write(editor.Line01, "page two")
+                editor.addPage.PerformClick()
+                editor.bookSave.PerformClick()
+
+                Start()
+                Answer(Choose(folder & "/Tale/Data/Books/Tale.book"))
+                App.Book_Create.bookLoad.PerformClick()
+                Dim create = App.Book_Create
+                Assert.Equal({folder, "Tale"}, {create.bookFolder.Text, create.bookName.Text})
+                Assert.Equal({"A note", "A Title", "An Author", " "}, {create.bookNote.Text, create.bookTitle.Text, create.bookAuthor.Text, create.bookImage.Text})
+                editor = App.Write_Book
+                Assert.True(editor.Visible)
+                Assert.Equal({"page one", "", "third line", ""}, {editor.Line01.Text, editor.Line02.Text, editor.Line03.Text, editor.Line14.Text})
+                Assert.Equal("Page #1", editor.GroupBox1.Text)
+                Assert.Equal("(54)", editor.lineLength02.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub PictureOnALineIsCopiedAndLocksTheLinesItCovers()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 200, 50)
+        Dim notPng As String = Path.Combine(folder, "pic.gif")
+        File.WriteAllText(notPng, "not a picture")
+        Dim tooWide As String = Png(folder, "wide", 201, 20)
+        Dim tooTall As String = Png(folder, "tall", 20, 45)
+        Dim pictures As String = folder & "/Tale/Graphics/Pictures/Books/Tale"
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line02, "keep")
+                Answer(Choose(notPng), Note(), Choose(tooWide), Press("Yes"), Note())
+                editor.addImage1.PerformClick()
+                editor.addImage1.PerformClick()
+                Answer(Choose(tooTall), Press("Yes"), Note())
+                editor.addImage13.PerformClick()
+                Assert.Contains("other than a PNG", Messages(1))
+                Assert.Contains("too Wide to be displayed - 201 px", Messages(2))
+                Assert.Contains("too large to be displayed - 45 px", Messages(3))
+                Assert.Equal({"", "keep", ""}, {editor.Line01.Text, editor.Line02.Text, editor.Line13.Text})
+                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+                Assert.Empty(Directory.GetFiles(pictures))
+
+                Write(editor.Line02, "")
+                Answer(Choose(picture), Press("Yes"))
+                editor.addImage1.PerformClick()
+                Assert.Matches("^bi_pic_\d+$", editor.Line01.Text)
+                Assert.Equal({pictures & "/" & editor.Line01.Text & ".png"}, Directory.GetFiles(pictures))
+                Assert.Equal({True, True, True, False}, Locked({1, 2, 3, 4}))
+                Assert.True(editor.removeImage1.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub RemovingAPictureUnlocksItsLinesAndDeletesTheCopy()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 100, 30)
+        Dim pictures As String = folder & "/Tale/Graphics/Pictures/Books/Tale"
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Answer(Choose(picture), Press("Yes"))
+                editor.addImage2.PerformClick()
+                Assert.Equal({False, True, True, False}, Locked({1, 2, 3, 4}))
+
+                editor.removeImage2.PerformClick()
+                Assert.Empty(Directory.GetFiles(pictures))
+                Assert.Equal("", editor.Line02.Text)
+                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+                Assert.True(editor.addImage2.Enabled)
+                Assert.False(editor.removeImage2.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub StoredPageWithAPictureIsShownLockedAgain()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 100, 100)
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Answer(Choose(picture), Press("Yes"))
+                editor.addImage1.PerformClick()
+                Dim name As String = editor.Line01.Text
+                Write(editor.Line07, "after the picture")
+                editor.addPage.PerformClick()
+                Assert.Equal("Page #2", editor.GroupBox1.Text)
+                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+
+                editor.prevPage.PerformClick()
+                Assert.Equal("Page #1", editor.GroupBox1.Text)
+                Assert.Equal({name, "after the picture"}, {editor.Line01.Text, editor.Line07.Text})
+                Assert.Equal({True, True, True, True, True, False}, Locked({1, 2, 3, 4, 5, 6}))
+                Assert.True(editor.removeImage1.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ModifyCancelChangesNothingAndOkSavesTheNewHeader()
+        Dim folder As String = NewFolder()
+        Dim cover As String = Png(folder, "Cover", 40, 40)
+        Dim book As String = folder & "/Tale/Data/Books/Tale.book"
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale", cover:=cover)
+                Dim editor = App.Write_Book
+                Dim before As String = File.ReadAllText(book)
+                Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
+                                                           change.bookTitle.Text = "Other Title"
+                                                           change.Cancel_Button.PerformClick()
+                                                       End Sub))
+                editor.baseChange.PerformClick()
+                Assert.Equal("A Title", App.Book_Create.bookTitle.Text)
+                Assert.Equal(before, File.ReadAllText(book))
+
+                Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
+                                                           change.bookNote.Text = "New note"
+                                                           change.bookTitle.Text = "New Title"
+                                                           change.bookAuthor.Text = "New Author"
+                                                           change.OK_Button.PerformClick()
+                                                       End Sub), Press("Yes"))
+                editor.baseChange.PerformClick()
+                Assert.Equal({"New note", "New Title", "New Author", "bi_cover", "Book"}, File.ReadAllLines(book).Take(5))
+                Assert.True(File.Exists(folder & "/Tale/Graphics/Pictures/Books/Tale/bi_cover.png"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ModifyRenamesTheBooksFolderPicturesAndFile()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 20, 20)
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Answer(Choose(picture), Press("Yes"))
+                editor.addImage1.PerformClick()
+                Dim name As String = editor.Line01.Text
+                editor.addPage.PerformClick()
+                Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
+                                                           change.changeFolder.PerformClick()
+                                                           change.OK_Button.PerformClick()
+                                                       End Sub), Choose(folder & "/Saga"), Press("Yes"))
+                editor.baseChange.PerformClick()
+                Assert.False(Directory.Exists(folder & "/Tale"))
+                Assert.True(File.Exists(folder & "/Saga/Graphics/Pictures/Books/Saga/" & name & ".png"))
+                Dim lines As String() = File.ReadAllLines(folder & "/Saga/Data/Books/Saga.book")
+                Assert.Equal({"A Title", "Book", name}, {lines(1), lines(4), lines(5)})
+                Assert.Equal("Saga", App.Book_Create.bookName.Text)
+            End Sub)
+    End Sub
+End Class
