@@ -446,8 +446,9 @@ Partial Public Class Write_Book
             j = 1
             i = 0
 
-            ' Reads the file picked in Book_Create.loadBook, not the path bookSave builds.
-            bookFile = System.IO.File.OpenText(Book_Create.loadBook.FileName)
+            ' Reads the file that bookSave_Click writes, and only its pages are kept.
+            bookFile = System.IO.File.OpenText(Book_Create.bookFolder.Text + "\" + Book_Create.bookName.Text + "\Data\Books\" + Book_Create.bookName.Text + ".book")
+            Array.Clear(bookArray, 0, bookArray.Length)
             ' The first five lines of the file are the header and go to bookMain(0, 0) through
             ' bookMain(0, 4); pages start on the sixth line.
             bookMain(0, 0) = bookFile.ReadLine
@@ -514,7 +515,7 @@ Partial Public Class Write_Book
             If Line13.Text = " " Then Line13.Text = ""
             If Line14.Text = " " Then Line14.Text = ""
 
-            Set_Counters()
+            firstPage_Click(Me, e)
         End If
     End Sub
 End Class
