@@ -271,8 +271,11 @@ Partial Public Class Write_Book
                 ' cleared only after it returns.
                 bookSave_Click(Me, e)
             End If
-            ' Only the Book_Create fields are reset here. The Line boxes on this form keep their
-            ' text, because the form is hidden, not closed.
+            ' The form is hidden, not closed, so its pages, lines and page number are cleared
+            ' here along with the Book_Create fields.
+            Array.Clear(bookArray, 0, bookArray.Length)
+            myPage = 1
+            Update_Buttons()
             Book_Create.bookFolder.Text = ""
             Book_Create.bookName.Text = ""
             Book_Create.bookNote.Text = ""
