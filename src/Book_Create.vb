@@ -260,12 +260,15 @@ Public Class Book_Create
             theType = goBFSR.ReadLine
             ' If the type is not one of these three, lLength and lMax stay at 0.
             If theType = "Book" Then
+                typeBook_Click(sender, e)
                 lLength = "34"
                 lMax = "59"
             ElseIf theType = "Scroll" Then
+                typeScroll_Click(sender, e)
                 lLength = "54"
                 lMax = "95"
             ElseIf theType = "Paper" Then
+                typePaper_Click(sender, e)
                 lLength = "52"
                 lMax = "95"
             End If
