@@ -105,7 +105,7 @@ Partial Public Class Write_Book
                 End If
             Else
                 MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
-                Line01.Text = ""
+                Line04.Text = ""
             End If
         End If
     End Sub
@@ -264,7 +264,7 @@ Partial Public Class Write_Book
                 End If
             Else
                 MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
-                Line01.Text = ""
+                Line05.Text = ""
             End If
         End If
     End Sub
@@ -407,7 +407,7 @@ Partial Public Class Write_Book
                 End If
             Else
                 MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
-                Line01.Text = ""
+                Line06.Text = ""
             End If
         End If
     End Sub
@@ -541,7 +541,7 @@ Partial Public Class Write_Book
                 End If
             Else
                 MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
-                Line01.Text = ""
+                Line07.Text = ""
             End If
         End If
     End Sub
