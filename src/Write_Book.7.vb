@@ -233,8 +233,9 @@ Partial Public Class Write_Book
         ' Add +1 to the current page #
         If myPage = 99 Then
             MsgBox("Warning! You have reached page 99." & cr & "You cannot make any more pages in this book.")
+        Else
+            myPage = myPage + 1
         End If
-        myPage = myPage + 1
         GroupBox1.Text = "Page #" & myPage
         Update_Buttons()
         ' Next is only disabled here, never enabled; an unwritten page means there is nothing
@@ -349,6 +350,7 @@ Partial Public Class Write_Book
     Private Sub firstPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles firstPage.Click
         myPage = 1
         prevPage.Enabled = False
+        nextPage.Enabled = bookArray(myPage + 1, 0) <> Nothing
         GroupBox1.Text = "Page #" & myPage
         Update_Buttons()
     End Sub

@@ -65,10 +65,10 @@ Partial Public Class Write_Book
     ''' </summary>
     Dim bookMain(0, 4) As String
     ''' <summary>
-    ''' This holds 100 pages of 14 lines each, indices 0 to 99 and 0 to 13, so a page index past 99
-    ''' has no row and raises IndexOutOfRangeException.
+    ''' Rows 1 to 99 hold the pages, 14 lines each at indices 0 to 13. Row 100 stays empty, so the
+    ''' scans for the first unwritten page end there when all 99 pages are stored.
     ''' </summary>
-    Dim bookArray(99, 13) As String
+    Dim bookArray(100, 13) As String
 
     ''' <summary>
     ''' The WithEvents fields stay Nothing until InitializeComponent runs, so no control may be
