@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>The jobs of the editor, Write_Book, on books made in the test.</summary>
-Public Class WriteBookTests
+Partial Public Class WriteBookTests
 
     Private Shared Function Locked(lineNumbers As IEnumerable(Of Integer)) As Boolean()
         Return lineNumbers.Select(Function(n) Not Editor(Of TextBox)("Line" & n.ToString("00")).Enabled).ToArray()
@@ -169,6 +169,137 @@ Public Class WriteBookTests
                 Dim lines As String() = File.ReadAllLines(folder & "/Saga/Data/Books/Saga.book")
                 Assert.Equal({"A Title", "Book", name}, {lines(1), lines(4), lines(5)})
                 Assert.Equal("Saga", App.Book_Create.bookName.Text)
+            End Sub)
+    End Sub
+End Class
+Partial Public Class WriteBookTests
+
+    <Fact>
+    Sub RefreshReloadsTheLastSaveOnPageOne()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 20, 30)
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "saved page")
+                Answer(Choose(picture), Press("Yes"))
+                editor.addImage3.PerformClick()
+                editor.addPage.PerformClick()
+                editor.bookSave.PerformClick()
+                Write(editor.Line03, "not saved")
+                editor.addPage.PerformClick()
+
+                Answer(Press("Yes"))
+                editor.bookRefresh.PerformClick()
+                Assert.Equal("Reload from last save?", App.warnQuit.TextBox1.Text)
+                Assert.Equal("Page #1", editor.GroupBox1.Text)
+                Assert.False(editor.prevPage.Enabled)
+                Assert.False(editor.nextPage.Enabled)
+                Assert.Equal("saved page", editor.Line01.Text)
+                Assert.Equal({False, False, True, True, False}, Locked({1, 2, 3, 4, 5}))
+                Assert.DoesNotContain("not saved", editor.filePreview.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub CreateNewBookStartsTheNextBookFromItsOwnContent()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "First")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "first book")
+                editor.addPage.PerformClick()
+                Write(editor.Line01, "typed")
+                Answer(Press("No"))
+                editor.newBook.PerformClick()
+                Assert.Equal("Save First before starting a New book?", App.warnQuit.TextBox1.Text)
+                Assert.True(App.Book_Create.Visible)
+                Assert.False(editor.Visible)
+                Assert.Equal("", App.Book_Create.bookName.Text)
+
+                CreateBook(folder, "Second")
+                Assert.Same(editor, App.Write_Book)
+                Assert.Equal({"Page #1", "", ""}, {editor.GroupBox1.Text, editor.Line01.Text, editor.Line02.Text})
+                Write(editor.Line01, "second book")
+                editor.addPage.PerformClick()
+                editor.bookSave.PerformClick()
+                Dim lines As String() = File.ReadAllLines(folder & "/Second/Data/Books/Second.book")
+                Assert.Equal("second book", lines(5))
+                Assert.DoesNotContain("first book", lines)
+                Assert.DoesNotContain("first book", editor.filePreview.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub LoadedBookKeepsItsTypeForTheInstructions()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale", "Paper")
+                Start()
+                Answer(Choose(folder & "/Tale/Data/Books/Tale.book"))
+                App.Book_Create.bookLoad.PerformClick()
+                Assert.True(App.Book_Create.typePaper.Checked)
+                Assert.Equal({"500", "300"}, {App.Book_Create.maxWidth.Text, App.Book_Create.maxHeight.Text})
+
+                Answer(Press("OK"))
+                App.Write_Book.Instructions.PerformClick()
+                Assert.Equal("$scene = Book_Event.new(""Tale"",""Paper"")", App.setupInst.instCode.Text)
+                Assert.Equal("$scene = Book_Event.new(""Tale"",""Paper"",150)", App.setupInst.InstOpac.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub FirstAndNextStepThroughStoredPagesAndStopAtPage99()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "page 1")
+                editor.addPage.PerformClick()
+                Write(editor.Line01, "page 2")
+                editor.addPage.PerformClick()
+                Assert.False(editor.nextPage.Enabled)
+
+                editor.firstPage.PerformClick()
+                Assert.Equal({"Page #1", "page 1"}, {editor.GroupBox1.Text, editor.Line01.Text})
+                Assert.True(editor.nextPage.Enabled)
+                editor.nextPage.PerformClick()
+                Assert.Equal({"Page #2", "page 2"}, {editor.GroupBox1.Text, editor.Line01.Text})
+
+                editor.nextPage.PerformClick()
+                For page As Integer = 3 To 98
+                    Write(editor.Line01, "page " & page)
+                    editor.addPage.PerformClick()
+                Next
+                Write(editor.Line01, "page 99")
+                Answer(Note())
+                editor.addPage.PerformClick()
+                Assert.Equal({"Page #99", "page 99"}, {editor.GroupBox1.Text, editor.Line01.Text})
+                Answer(Note())
+                editor.nextPage.PerformClick()
+                Assert.Contains("You cannot make any more pages", Messages.Last())
+                Assert.Equal({"Page #99", "page 99"}, {editor.GroupBox1.Text, editor.Line01.Text})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub NonPngOnLineFourClearsOnlyLineFour()
+        Dim folder As String = NewFolder()
+        Dim notPng As String = Path.Combine(folder, "pic.gif")
+        File.WriteAllText(notPng, "not a picture")
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "first line")
+                Answer(Choose(notPng), Note())
+                editor.addImage4.PerformClick()
+                Assert.Contains("other than a PNG", Messages.Last())
+                Assert.Equal("first line", editor.Line01.Text)
             End Sub)
     End Sub
 End Class
