@@ -91,8 +91,16 @@ Module UI
         For Each formProperty In forms.GetType().GetProperties()
             formProperty.SetValue(forms, Nothing)
         Next
-        ' Disposing Write_Book ends the application, which posts a quit message; this takes it.
-        Application.DoEvents()
+        ' Ending the application (Quit does, and disposing Write_Book) posts quit messages through
+        ' the X server; a message posted after them comes back after them, and by then they are taken.
+        Dim drained As Boolean = False
+        Using marker As New Control()
+            marker.CreateControl()
+            marker.BeginInvoke(New Action(Sub() drained = True))
+            Do Until drained
+                Application.DoEvents()
+            Loop
+        End Using
         Messages.Clear()
         Book_Writer.My.MyProject.Forms.Book_Create.Show()
     End Sub

@@ -303,3 +303,126 @@ Partial Public Class WriteBookTests
             End Sub)
     End Sub
 End Class
+
+Partial Public Class WriteBookTests
+
+    <Fact>
+    Sub LineCounterCountsDownAndTurnsRedPastTheTypesLength()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                SoundPlayed()
+                Write(editor.Line05, New String("x"c, 34))
+                Assert.Equal("(0)", editor.lineLength05.Text)
+                Assert.Equal({Color.Black, Color.Black}, {editor.Line05.ForeColor, editor.lineLength05.ForeColor})
+                Assert.Null(SoundPlayed())
+
+                Write(editor.Line05, New String("x"c, 36))
+                Assert.Equal("(-2)", editor.lineLength05.Text)
+                Assert.Equal({Color.Red, Color.Red}, {editor.Line05.ForeColor, editor.lineLength05.ForeColor})
+                Assert.Equal(Application.StartupPath & "\sound\eol.wav", SoundPlayed())
+                Assert.False(editor.addImage5.Enabled)
+
+                Write(editor.Line05, "")
+                Assert.Equal("(34)", editor.lineLength05.Text)
+                Assert.Equal(Color.Black, editor.Line05.ForeColor)
+                Assert.True(editor.addImage5.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub AddPageStoresThePageAndShowsTheNext()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "first")
+                Write(editor.Line03, "third")
+                editor.addPage.PerformClick()
+                Assert.Equal({"Page #2", "", ""}, {editor.GroupBox1.Text, editor.Line01.Text, editor.Line03.Text})
+                Assert.True(editor.prevPage.Enabled)
+                Assert.False(editor.nextPage.Enabled)
+                Assert.True(editor.bookSave.Enabled)
+                Dim page As String() = {"first", " ", "third"}.Concat(Enumerable.Repeat(" ", 11)).ToArray()
+                Assert.Equal({"A note", "A Title", "An Author", " ", "Book"}.Concat(page).Concat({""}),
+                             editor.filePreview.Text.Split({vbCrLf}, StringSplitOptions.None))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub SaveWritesTheHeaderAndEveryStoredPageInOrder()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale", "Scroll")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "page one")
+                editor.addPage.PerformClick()
+                Write(editor.Line14, "page two")
+                editor.addPage.PerformClick()
+                editor.bookSave.PerformClick()
+                Assert.False(editor.bookSave.Enabled)
+                Dim lines As String() = File.ReadAllLines(folder & "/Tale/Data/Books/Tale.book")
+                Assert.Equal({"A note", "A Title", "An Author", " ", "Scroll", "page one"}, lines.Take(6))
+                Assert.Equal({"page two", ""}, lines.Skip(5 + 27))
+                Assert.All(lines.Skip(6).Take(26), Sub(line) Assert.Equal(" ", line))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub InstructionsShowTheScriptLineFolderAndBookFile()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale", "Scroll")
+                Answer(Press("OK"))
+                App.Write_Book.Instructions.PerformClick()
+                Dim instructions = App.setupInst
+                Assert.Equal("$scene = Book_Event.new(""Tale"",""Scroll"")", instructions.instCode.Text)
+                Assert.Equal(folder & "\Tale\", instructions.instDir.Text)
+                Assert.Equal(folder & "\Tale\Data\Books\Tale.book", instructions.instBook.Text)
+                Assert.Equal("$scene = Book_Event.new(""Tale"",""Scroll"",150)", instructions.InstOpac.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub QuitAsksStoresTheTypedPageSavesAndShowsTheInstructions()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                Dim editor = App.Write_Book
+                Write(editor.Line01, "page one")
+                editor.addPage.PerformClick()
+                Write(editor.Line02, "typed, not added")
+                Answer(Press("No"))
+                editor.quitApp.PerformClick()
+                Assert.True(editor.Visible)
+                Assert.Equal("Are you sure you are finished with this book?", App.warnQuit.TextBox1.Text)
+
+                Answer(Press("Yes"), Press("Add"), Press("OK"))
+                editor.quitApp.PerformClick()
+                Assert.Empty(Application.OpenForms)
+                Dim lines As String() = File.ReadAllLines(folder & "/Tale/Data/Books/Tale.book")
+                Assert.Equal({"page one", "typed, not added"}, {lines(5), lines(5 + 14 + 1)})
+                Assert.Equal("$scene = Book_Event.new(""Tale"",""Book"")", App.setupInst.instCode.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub HelpButtonsShowTheirText()
+        Dim folder As String = NewFolder()
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                App.Write_Book.helpImage1.PerformClick()
+                Assert.True(App.Show_Help.Visible)
+                Assert.Contains("To remove an Image, press the 'R' button.", App.Show_Help.helpBox.Text)
+                App.Write_Book.previewHelp.PerformClick()
+                Assert.Contains("A preview of what your book file looks like.", App.Show_Help.helpBox.Text)
+            End Sub)
+    End Sub
+End Class
