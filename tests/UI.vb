@@ -180,6 +180,12 @@ Module UI
         create.bookCreate.PerformClick()
     End Sub
 
+    ''' <summary>Puts the picture on the button's line, accepting it in the preview.</summary>
+    Sub AddPicture(addImage As Button, picture As String)
+        Answer(Choose(picture), Press("Yes"))
+        addImage.PerformClick()
+    End Sub
+
     ''' <summary>Types the text into the box.</summary>
     Sub Write(box As TextBox, text As String)
         box.Text = text

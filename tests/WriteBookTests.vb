@@ -58,12 +58,11 @@ Partial Public Class WriteBookTests
                 Assert.Contains("too Wide to be displayed - 201 px", Messages(2))
                 Assert.Contains("too large to be displayed - 45 px", Messages(3))
                 Assert.Equal({"", "keep", ""}, {editor.Line01.Text, editor.Line02.Text, editor.Line13.Text})
-                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+                Assert.DoesNotContain(True, Locked(Enumerable.Range(1, 14)))
                 Assert.Empty(Directory.GetFiles(pictures))
 
                 Write(editor.Line02, "")
-                Answer(Choose(picture), Press("Yes"))
-                editor.addImage1.PerformClick()
+                AddPicture(editor.addImage1, picture)
                 Assert.Matches("^bi_pic_\d+$", editor.Line01.Text)
                 Assert.Equal({pictures & "/" & editor.Line01.Text & ".png"}, Directory.GetFiles(pictures))
                 Assert.Equal({True, True, True, False}, Locked({1, 2, 3, 4}))
@@ -80,14 +79,13 @@ Partial Public Class WriteBookTests
                 Start()
                 CreateBook(folder, "Tale")
                 Dim editor = App.Write_Book
-                Answer(Choose(picture), Press("Yes"))
-                editor.addImage2.PerformClick()
+                AddPicture(editor.addImage2, picture)
                 Assert.Equal({False, True, True, False}, Locked({1, 2, 3, 4}))
 
                 editor.removeImage2.PerformClick()
                 Assert.Empty(Directory.GetFiles(pictures))
                 Assert.Equal("", editor.Line02.Text)
-                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+                Assert.DoesNotContain(True, Locked(Enumerable.Range(1, 14)))
                 Assert.True(editor.addImage2.Enabled)
                 Assert.False(editor.removeImage2.Enabled)
             End Sub)
@@ -101,13 +99,12 @@ Partial Public Class WriteBookTests
                 Start()
                 CreateBook(folder, "Tale")
                 Dim editor = App.Write_Book
-                Answer(Choose(picture), Press("Yes"))
-                editor.addImage1.PerformClick()
+                AddPicture(editor.addImage1, picture)
                 Dim name As String = editor.Line01.Text
                 Write(editor.Line07, "after the picture")
                 editor.addPage.PerformClick()
                 Assert.Equal("Page #2", editor.GroupBox1.Text)
-                Assert.All(Locked(Enumerable.Range(1, 14)), Sub(isLocked) Assert.False(isLocked))
+                Assert.DoesNotContain(True, Locked(Enumerable.Range(1, 14)))
 
                 editor.prevPage.PerformClick()
                 Assert.Equal("Page #1", editor.GroupBox1.Text)
@@ -155,8 +152,7 @@ Partial Public Class WriteBookTests
                 Start()
                 CreateBook(folder, "Tale")
                 Dim editor = App.Write_Book
-                Answer(Choose(picture), Press("Yes"))
-                editor.addImage1.PerformClick()
+                AddPicture(editor.addImage1, picture)
                 Dim name As String = editor.Line01.Text
                 editor.addPage.PerformClick()
                 Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
@@ -183,8 +179,7 @@ Partial Public Class WriteBookTests
                 CreateBook(folder, "Tale")
                 Dim editor = App.Write_Book
                 Write(editor.Line01, "saved page")
-                Answer(Choose(picture), Press("Yes"))
-                editor.addImage3.PerformClick()
+                AddPicture(editor.addImage3, picture)
                 editor.addPage.PerformClick()
                 editor.bookSave.PerformClick()
                 Write(editor.Line03, "not saved")
