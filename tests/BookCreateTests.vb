@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>The jobs of the Create Book window.</summary>
 Public Class BookCreateTests
 

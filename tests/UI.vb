@@ -1,8 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.IO
-Imports System.Reflection
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

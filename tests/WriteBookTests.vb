@@ -1,7 +1,5 @@
-Imports System.IO
-
 ''' <summary>The jobs of the editor, Write_Book, on books made in the test.</summary>
-Partial Public Class WriteBookTests
+Public Class WriteBookTests
 
     Private Shared Function Locked(lineNumbers As IEnumerable(Of Integer)) As Boolean()
         Return lineNumbers.Select(Function(n) Not Editor(Of TextBox)("Line" & n.ToString("00")).Enabled).ToArray()
@@ -167,8 +165,6 @@ Partial Public Class WriteBookTests
                 Assert.Equal("Saga", App.Book_Create.bookName.Text)
             End Sub)
     End Sub
-End Class
-Partial Public Class WriteBookTests
 
     <Fact>
     Sub RefreshReloadsTheLastSaveOnPageOne()
@@ -297,9 +293,6 @@ Partial Public Class WriteBookTests
                 Assert.Equal("first line", editor.Line01.Text)
             End Sub)
     End Sub
-End Class
-
-Partial Public Class WriteBookTests
 
     <Fact>
     Sub LineCounterCountsDownAndTurnsRedPastTheTypesLength()
