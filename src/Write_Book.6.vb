@@ -479,42 +479,10 @@ Partial Public Class Write_Book
                 If myString <> Nothing Then bookBuilder.Insert(bookBuilder.Length, myString + cr)
             Next
 
-            ' Reload always shows page 1; page 0 of bookArray is never filled from the file.
-            myPage = 1
-            Line01.Text = bookArray(myPage, 0)
-            Line02.Text = bookArray(myPage, 1)
-            Line03.Text = bookArray(myPage, 2)
-            Line04.Text = bookArray(myPage, 3)
-            Line05.Text = bookArray(myPage, 4)
-            Line06.Text = bookArray(myPage, 5)
-            Line07.Text = bookArray(myPage, 6)
-            Line08.Text = bookArray(myPage, 7)
-            Line09.Text = bookArray(myPage, 8)
-            Line10.Text = bookArray(myPage, 9)
-            Line11.Text = bookArray(myPage, 10)
-            Line12.Text = bookArray(myPage, 11)
-            Line13.Text = bookArray(myPage, 12)
-            Line14.Text = bookArray(myPage, 13)
             filePreview.Text = bookBuilder.ToString
             bookFile.Close()
 
-            ' A line holding just one space is shown as an empty box; filePreview was filled above
-            ' and keeps the space.
-            If Line01.Text = " " Then Line01.Text = ""
-            If Line02.Text = " " Then Line02.Text = ""
-            If Line03.Text = " " Then Line03.Text = ""
-            If Line04.Text = " " Then Line04.Text = ""
-            If Line05.Text = " " Then Line05.Text = ""
-            If Line06.Text = " " Then Line06.Text = ""
-            If Line07.Text = " " Then Line07.Text = ""
-            If Line08.Text = " " Then Line08.Text = ""
-            If Line09.Text = " " Then Line09.Text = ""
-            If Line10.Text = " " Then Line10.Text = ""
-            If Line11.Text = " " Then Line11.Text = ""
-            If Line12.Text = " " Then Line12.Text = ""
-            If Line13.Text = " " Then Line13.Text = ""
-            If Line14.Text = " " Then Line14.Text = ""
-
+            ' Page 1 is shown as First shows it, with its picture lines locked.
             firstPage_Click(Me, e)
         End If
     End Sub
