@@ -138,7 +138,7 @@ Partial Public Class Write_Book
         outArray = IO.Directory.GetFiles(Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\")
         ' This is the file count minus one. With 3 files, picNum is 2.
         picNum = outArray.Length - 1
-        Set_Counters()
+        Update_Buttons()
 
     End Sub
 

@@ -282,6 +282,8 @@ Partial Public Class Write_Book
             Book_Create.bookTitle.Text = ""
             Book_Create.bookAuthor.Text = ""
             Book_Create.bookImage.Text = ""
+            Book_Create.imageBrowse.Enabled = True
+            Book_Create.removeImage.Enabled = False
             ' Book_Create is shown before this form hides, so one window stays visible throughout.
             Book_Create.Show()
             Me.Hide()

@@ -34,6 +34,25 @@ Public Class WriteBookTests
     End Sub
 
     <Fact>
+    Sub LoadShowsPageOnesPictureLocked()
+        Dim folder As String = NewFolder()
+        Dim picture As String = Png(folder, "pic", 100, 50)
+        Run(Sub()
+                Start()
+                CreateBook(folder, "Tale")
+                AddPicture(App.Write_Book.addImage3, picture)
+                App.Write_Book.addPage.PerformClick()
+                App.Write_Book.bookSave.PerformClick()
+
+                Start()
+                Answer(Choose(folder & "/Tale/Data/Books/Tale.book"))
+                App.Book_Create.bookLoad.PerformClick()
+                Assert.Equal({False, True, True, True, False}, Locked({2, 3, 4, 5, 6}))
+                Assert.True(Editor(Of Button)("removeImage3").Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub PictureOnALineIsCopiedAndLocksTheLinesItCovers()
         Dim folder As String = NewFolder()
         Dim picture As String = Png(folder, "pic", 200, 50)
@@ -220,6 +239,21 @@ Public Class WriteBookTests
                 Assert.Equal("second book", lines(5))
                 Assert.DoesNotContain("first book", lines)
                 Assert.DoesNotContain("first book", editor.filePreview.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub CreateNewBookAfterABookWithACoverLetsTheNextChooseOne()
+        Dim folder As String = NewFolder()
+        Dim cover As String = Png(folder, "cover", 100, 100)
+        Run(Sub()
+                Start()
+                CreateBook(folder, "First", cover:=cover)
+                Answer(Press("No"))
+                App.Write_Book.newBook.PerformClick()
+                Answer(Choose(cover), Press("Yes"))
+                App.Book_Create.imageBrowse.PerformClick()
+                Assert.Equal(cover.ToLower(), App.Book_Create.bookImage.Text)
             End Sub)
     End Sub
 
