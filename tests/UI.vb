@@ -39,8 +39,10 @@ Module UI
 
     Sub New()
         ' The forms look for help.chm and sound\eol.wav beside the running executable, which here is
-        ' the test host; the build puts the shipped files beside the tests.
-        Dim shipped As String = AppDomain.CurrentDomain.BaseDirectory
+        ' the test host; the build puts the shipped files beside the tests. xunit.runner.json keeps the
+        ' tests in the test host's AppDomain, because Mono was seen to hang unloading one that had held
+        ' the forms.
+        Dim shipped As String = Path.GetDirectoryName(GetType(UI).Assembly.Location)
         If Path.GetFullPath(shipped).TrimEnd("/"c) <> Path.GetFullPath(Application.StartupPath).TrimEnd("/"c) Then
             Directory.CreateDirectory(Path.Combine(Application.StartupPath, "sound"))
             File.Copy(Path.Combine(shipped, "help.chm"), Path.Combine(Application.StartupPath, "help.chm"), True)

@@ -48,7 +48,7 @@ Public Class WriteBookTests
                 Answer(Choose(folder & "/Tale/Data/Books/Tale.book"))
                 App.Book_Create.bookLoad.PerformClick()
                 Assert.Equal({False, True, True, True, False}, Locked({2, 3, 4, 5, 6}))
-                Assert.True(Editor(Of Button)("removeImage3").Enabled)
+                Assert.True(App.Write_Book.removeImage3.Enabled)
             End Sub)
     End Sub
 
