@@ -56,65 +56,8 @@ Partial Public Class Write_Book
                 End If
             Next
             myPage = 1
-            Line01.Text = bookArray(myPage, 0)
-            Line02.Text = bookArray(myPage, 1)
-            Line03.Text = bookArray(myPage, 2)
-            Line04.Text = bookArray(myPage, 3)
-            Line05.Text = bookArray(myPage, 4)
-            Line06.Text = bookArray(myPage, 5)
-            Line07.Text = bookArray(myPage, 6)
-            Line08.Text = bookArray(myPage, 7)
-            Line09.Text = bookArray(myPage, 8)
-            Line10.Text = bookArray(myPage, 9)
-            Line11.Text = bookArray(myPage, 10)
-            Line12.Text = bookArray(myPage, 11)
-            Line13.Text = bookArray(myPage, 12)
-            Line14.Text = bookArray(myPage, 13)
             filePreview.Text = pageBuild.ToString()
             loadRead.Close()
-            ' A single space marks a blank line in the file. The boxes show it as empty.
-            If Line01.Text = " " Then
-                Line01.Text = ""
-            End If
-            If Line02.Text = " " Then
-                Line02.Text = ""
-            End If
-            If Line03.Text = " " Then
-                Line03.Text = ""
-            End If
-            If Line04.Text = " " Then
-                Line04.Text = ""
-            End If
-            If Line05.Text = " " Then
-                Line05.Text = ""
-            End If
-            If Line06.Text = " " Then
-                Line06.Text = ""
-            End If
-            If Line07.Text = " " Then
-                Line07.Text = ""
-            End If
-            If Line08.Text = " " Then
-                Line08.Text = ""
-            End If
-            If Line09.Text = " " Then
-                Line09.Text = ""
-            End If
-            If Line10.Text = " " Then
-                Line10.Text = ""
-            End If
-            If Line11.Text = " " Then
-                Line11.Text = ""
-            End If
-            If Line12.Text = " " Then
-                Line12.Text = ""
-            End If
-            If Line13.Text = " " Then
-                Line13.Text = ""
-            End If
-            If Line14.Text = " " Then
-                Line14.Text = ""
-            End If
             ' The first page is shown, so there is nothing before it.
             prevPage.Enabled = False
             nextPage.Enabled = True
@@ -138,6 +81,7 @@ Partial Public Class Write_Book
         outArray = IO.Directory.GetFiles(Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\")
         ' This is the file count minus one. With 3 files, picNum is 2.
         picNum = outArray.Length - 1
+        ' Shows page myPage as every page is shown: blank lines empty, picture lines locked.
         Update_Buttons()
 
     End Sub
