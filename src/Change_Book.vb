@@ -10,14 +10,17 @@ Public Class Change_Book
         warnQuit.TextBox1.Text = "This operation will cause a complete project save, continue?"
         Dim result As DialogResult = warnQuit.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
-            If Not Book_Create.bookName.Text = bookName.Text Then
+            If Not Book_Create.bookName.Text = bookName.Text Or Not Book_Create.bookFolder.Text = bookFolder.Text Then
                 ' The project folder must move first. The two steps below build their paths from
-                ' the new folder and name, and rename what still carries the old name inside it.
+                ' the new folder and name, and rename what still carries the old name inside it;
+                ' with the same name there is nothing to rename.
                 My.Computer.FileSystem.MoveDirectory(Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\", bookFolder.Text & "\" & bookName.Text & "\")
-                My.Computer.FileSystem.MoveDirectory(bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\", bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & bookName.Text & "\")
-                File.Move(bookFolder.Text & "\" & bookName.Text & "\Data\Books\" & Book_Create.bookName.Text & ".book", bookFolder.Text & "\" & bookName.Text & "\Data\Books\" & bookName.Text & ".book")
-                ' Book_Create is updated only after all three moves, because those moves read the
-                ' old name from it.
+                If Not Book_Create.bookName.Text = bookName.Text Then
+                    My.Computer.FileSystem.MoveDirectory(bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\", bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & bookName.Text & "\")
+                    File.Move(bookFolder.Text & "\" & bookName.Text & "\Data\Books\" & Book_Create.bookName.Text & ".book", bookFolder.Text & "\" & bookName.Text & "\Data\Books\" & bookName.Text & ".book")
+                End If
+                ' Book_Create is updated only after the moves, because those moves read the old
+                ' folder and name from it.
                 Book_Create.bookFolder.Text = bookFolder.Text
                 Book_Create.bookName.Text = bookName.Text
             End If

@@ -162,7 +162,7 @@ Public Class WriteBookTests
     End Sub
 
     <Fact>
-    Sub ModifyRenamesTheBooksFolderPicturesAndFile()
+    Sub ModifyMovesOrRenamesTheBooksFolderPicturesAndFile()
         Dim folder As String = NewFolder()
         Dim picture As String = Png(folder, "pic", 20, 20)
         Run(Sub()
@@ -172,16 +172,26 @@ Public Class WriteBookTests
                 AddPicture(editor.addImage1, picture)
                 Dim name As String = editor.Line01.Text
                 editor.addPage.PerformClick()
-                Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
-                                                           change.changeFolder.PerformClick()
-                                                           change.OK_Button.PerformClick()
-                                                       End Sub), Choose(folder & "/Saga"), Press("Yes"))
-                editor.baseChange.PerformClick()
+                Dim moveTo = Sub(target As String)
+                                 Answer(Act(Of Book_Writer.Change_Book)(Sub(change)
+                                                                            change.changeFolder.PerformClick()
+                                                                            change.OK_Button.PerformClick()
+                                                                        End Sub), Choose(target), Press("Yes"))
+                                 editor.baseChange.PerformClick()
+                             End Sub
+                moveTo(folder & "/Saga")
                 Assert.False(Directory.Exists(folder & "/Tale"))
                 Assert.True(File.Exists(folder & "/Saga/Graphics/Pictures/Books/Saga/" & name & ".png"))
                 Dim lines As String() = File.ReadAllLines(folder & "/Saga/Data/Books/Saga.book")
                 Assert.Equal({"A Title", "Book", name}, {lines(1), lines(4), lines(5)})
                 Assert.Equal("Saga", App.Book_Create.bookName.Text)
+
+                Directory.CreateDirectory(folder & "/Shelf")
+                moveTo(folder & "/Shelf/Saga")
+                Assert.False(Directory.Exists(folder & "/Saga"))
+                Assert.True(File.Exists(folder & "/Shelf/Saga/Graphics/Pictures/Books/Saga/" & name & ".png"))
+                Assert.True(File.Exists(folder & "/Shelf/Saga/Data/Books/Saga.book"))
+                Assert.Equal(folder & "/Shelf", App.Book_Create.bookFolder.Text)
             End Sub)
     End Sub
 
