@@ -79,7 +79,7 @@ Partial Public Class Write_Book
                     If getSize.Width > maxWidth Then
                         Line01.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & getSize.Width & " px")
-                    ElseIf getSize.Height > 308 Then
+                    ElseIf getSize.Height > Free_Height(1) Then
                         Line01.Text = ""
                         MsgBox("The Image you have selected is too Tall to be displayed - " & getSize.Height & " px")
                     Else
@@ -311,7 +311,7 @@ Partial Public Class Write_Book
                         Line02.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & getSize.Width & _
                                " px (" & maxWidth & ")")
-                    ElseIf getSize.Height > 286 Then
+                    ElseIf getSize.Height > Free_Height(2) Then
                         Line02.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & getSize.Height & " px")
                     Else
@@ -502,7 +502,7 @@ Partial Public Class Write_Book
                     If getSize.Width > maxWidth Then
                         Line03.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & getSize.Width & " px")
-                    ElseIf getSize.Height > 264 Then
+                    ElseIf getSize.Height > Free_Height(3) Then
                         Line03.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & getSize.Height & " px")
                     Else

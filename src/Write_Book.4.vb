@@ -43,7 +43,7 @@ Partial Public Class Write_Book
                     If myImg.Width > maxWidth Then
                         Line04.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImg.Width & " px")
-                    ElseIf myImg.Height > 242 Then
+                    ElseIf myImg.Height > Free_Height(4) Then
                         Line04.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImg.Height & " px")
                     Else
@@ -211,7 +211,7 @@ Partial Public Class Write_Book
                     If myImg.Width > maxWidth Then
                         Line05.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImg.Width & " px")
-                    ElseIf myImg.Height > 220 Then
+                    ElseIf myImg.Height > Free_Height(5) Then
                         Line05.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImg.Height & " px")
                     Else
@@ -360,7 +360,7 @@ Partial Public Class Write_Book
                     If myImg.Width > maxWidth Then
                         Line06.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImg.Width & " px")
-                    ElseIf myImg.Height > 198 Then
+                    ElseIf myImg.Height > Free_Height(6) Then
                         Line06.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImg.Height & " px")
                     Else
@@ -498,7 +498,7 @@ Partial Public Class Write_Book
                     If myImg.Width > maxWidth Then
                         Line07.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImg.Width & " px")
-                    ElseIf myImg.Height > 176 Then
+                    ElseIf myImg.Height > Free_Height(7) Then
                         Line07.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImg.Height & " px")
                     Else

@@ -47,7 +47,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line08.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImage.Width & " px")
-                    ElseIf myImage.Height > 154 Then
+                    ElseIf myImage.Height > Free_Height(8) Then
                         Line08.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImage.Height & " px")
                     Else
@@ -197,7 +197,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line09.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImage.Width & " px")
-                    ElseIf myImage.Height > 132 Then
+                    ElseIf myImage.Height > Free_Height(9) Then
                         Line09.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImage.Height & " px")
                     Else
@@ -318,7 +318,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line10.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImage.Width & " px")
-                    ElseIf myImage.Height > 110 Then
+                    ElseIf myImage.Height > Free_Height(10) Then
                         Line10.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImage.Height & " px")
                     Else
@@ -431,7 +431,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line11.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImage.Width & " px")
-                    ElseIf myImage.Height > 88 Then
+                    ElseIf myImage.Height > Free_Height(11) Then
                         Line11.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImage.Height & " px")
                     Else
@@ -534,7 +534,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line12.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " & myImage.Width & " px")
-                    ElseIf myImage.Height > 66 Then
+                    ElseIf myImage.Height > Free_Height(12) Then
                         Line12.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & myImage.Height & " px")
                     Else

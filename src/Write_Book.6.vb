@@ -34,7 +34,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line13.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " + CStr(myImage.Width) + " px")
-                    ElseIf myImage.Height > 44 Then
+                    ElseIf myImage.Height > Free_Height(13) Then
                         Line13.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " + CStr(myImage.Height) + " px")
                     Else
@@ -117,7 +117,7 @@ Partial Public Class Write_Book
                     If myImage.Width > maxWidth Then
                         Line14.Text = ""
                         MsgBox("The Image you have selected is too Wide to be displayed - " + CStr(myImage.Width) + " px")
-                    ElseIf myImage.Height > 22 Then
+                    ElseIf myImage.Height > Free_Height(14) Then
                         Line14.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " + CStr(myImage.Height) + " px")
                     Else

@@ -293,6 +293,18 @@ Partial Public Class Write_Book
         End If
     End Sub
 
+    ''' <summary>
+    ''' The height in px that a picture on line n may take: 22 for each line from n down to the
+    ''' first locked line below it, which belongs to another picture, or to Line14.
+    ''' </summary>
+    Function Free_Height(ByVal n As Int32) As Int32
+        Dim k As Int32 = n + 1
+        Do While k <= 14 AndAlso GroupBox1.Controls("Line" & Format(k, "00")).Enabled
+            k = k + 1
+        Loop
+        Return (k - n) * 22
+    End Function
+
     Sub Update_Buttons()
 
         ' Row myPage of bookArray fills the fourteen boxes from columns 0 to 13. myPage must be a

@@ -84,6 +84,13 @@ Public Class WriteBookTests
                 Assert.Equal({pictures & "/" & editor.Line01.Text & ".png"}, Directory.GetFiles(pictures))
                 Assert.Equal({True, True, True, False}, Locked({1, 2, 3, 4}))
                 Assert.True(editor.removeImage1.Enabled)
+
+                AddPicture(editor.addImage5, picture)
+                Answer(Choose(tooTall), Press("Yes"), Note())
+                editor.addImage4.PerformClick()
+                Assert.Contains("too large to be displayed - 45 px", Messages.Last())
+                Assert.Equal({False, True, True, True, False}, Locked({4, 5, 6, 7, 8}))
+                Assert.Equal(2, Directory.GetFiles(pictures).Length)
             End Sub)
     End Sub
 
