@@ -329,7 +329,7 @@ Public Class WriteBookTests
     End Sub
 
     <Fact>
-    Sub NonPngOnLineFourClearsOnlyLineFour()
+    Sub NonPngOnLinesFourToSevenClearsOnlyThatLine()
         Dim folder As String = NewFolder()
         Dim notPng As String = Path.Combine(folder, "pic.gif")
         File.WriteAllText(notPng, "not a picture")
@@ -338,10 +338,12 @@ Public Class WriteBookTests
                 CreateBook(folder, "Tale")
                 Dim editor = App.Write_Book
                 Write(editor.Line01, "first line")
-                Answer(Choose(notPng), Note())
-                editor.addImage4.PerformClick()
-                Assert.Contains("other than a PNG", Messages.Last())
-                Assert.Equal("first line", editor.Line01.Text)
+                For Each n In {4, 5, 6, 7}
+                    Answer(Choose(notPng), Note())
+                    UI.Editor(Of Button)("addImage" & n).PerformClick()
+                    Assert.Contains("other than a PNG", Messages.Last())
+                    Assert.Equal("first line", editor.Line01.Text)
+                Next
             End Sub)
     End Sub
 
