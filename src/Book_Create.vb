@@ -89,6 +89,7 @@ Public Class Book_Create
 
                 Else : MsgBox("The file you have chosen is too large for the type of book you are making. Your Image is " & imgLarge.Width & "x" & imgLarge.Height & " and the Max is " & maxWidth.Text & "x" & maxHeight.Text)
                 End If
+                imgLarge.Dispose()
 
             Else : MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
                 Exit Sub

@@ -108,6 +108,7 @@ Public Class Change_Book
                 Else
                     MsgBox("The file you have chosen is too large for the type of book you are making. Your Image is " & curImage.Width & "x" & curImage.Height & " and the Max is " & maxWidth.Text & "x" & maxHeight.Text)
                 End If
+                curImage.Dispose()
             Else
                 MsgBox("You have chosen a file other than a PNG, you must use PNG files to ensure compatibility.", , "")
             End If
