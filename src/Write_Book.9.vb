@@ -295,7 +295,8 @@ Partial Public Class Write_Book
 
     ''' <summary>
     ''' The height in px that a picture on line n may take: 22 for each line from n down to the
-    ''' first locked line below it, which belongs to another picture, or to Line14.
+    ''' line before the first locked one below it, which belongs to another picture, or down to
+    ''' Line14 when none is locked.
     ''' </summary>
     Function Free_Height(ByVal n As Int32) As Int32
         Dim k As Int32 = n + 1
