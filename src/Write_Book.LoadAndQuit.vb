@@ -2,25 +2,23 @@ Partial Public Class Write_Book
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Entry point from Book_Create. When temp is True the book is read from
+    ''' Entry point from Book_Create. When loadFile is True the book is read from
     ''' Book_Create.loadBook.FileName. The file holds five header lines followed by the body lines,
     ''' fourteen to a page. The parameters are untyped, so loadVal, maxLength and theType take
     ''' whatever the caller passes.
     ''' </summary>
-    Public Sub Load_Book(ByVal temp, ByVal temp2, ByVal temp3)
-        loadVal = temp
-        maxLength = temp2
-        theType = temp3
+    Public Sub Load_Book(ByVal loadFile, ByVal lineLength, ByVal bookType)
+        loadVal = loadFile
+        maxLength = lineLength
+        theType = bookType
         If loadVal = True Then
             Dim pageBuild As New System.Text.StringBuilder
-            Dim addLine, addPage As Integer
+            Dim pageNum, lineNum As Integer
             Dim lineLoad, bookLine As String
             Dim loadRead As System.IO.StreamReader
 
-            ' Despite the names, addLine is the page index, starting at 1, and addPage is the line
-            ' slot within that page, from 0 to 13.
-            addLine = 1
-            addPage = 0
+            pageNum = 1
+            lineNum = 0
             loadRead = System.IO.File.OpenText(Book_Create.loadBook.FileName)
             bookMain(0, 0) = loadRead.ReadLine
             bookMain(0, 1) = loadRead.ReadLine
@@ -32,13 +30,13 @@ Partial Public Class Write_Book
             Do
                 lineLoad = loadRead.ReadLine()
                 lineLoad = Replace(lineLoad, cr, "")
-                bookArray(addLine, addPage) = lineLoad
-                addPage = addPage + 1
+                bookArray(pageNum, lineNum) = lineLoad
+                lineNum = lineNum + 1
                 ' After fourteen lines the next page begins. For example, the fifteenth body line
                 ' lands in bookArray(2, 0).
-                If addPage >= 14 Then
-                    addPage = 0
-                    addLine = addLine + 1
+                If lineNum >= 14 Then
+                    lineNum = 0
+                    pageNum = pageNum + 1
                 End If
             Loop Until lineLoad Is Nothing
             'Takes the array and puts it back into a string
