@@ -105,7 +105,7 @@ Public Class Book_Create
     ''' </summary>
     Private Sub bookCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bookCreate.Click
         Dim bookFile As StringBuilder = New StringBuilder
-        Dim goBFS As StreamWriter
+        Dim bookWrite As StreamWriter
         Dim iTo, bookTo, bookFrom, Filename As String
         Dim lLength, lMax As Integer
         Dim dResult As DialogResult
@@ -206,12 +206,12 @@ Public Class Book_Create
                 bookFile.Insert(bookFile.Length, theType & cr)
                 Filename = bookFolder.Text & "\" & bookName.Text & "\Data\Books\" & Path.GetFileName(bookName.Text) & ".book"
                 ' An existing .book file with this name is deleted and written again from scratch.
-                If File.Exists(Filename) = False Then goBFS = File.CreateText(Filename) Else File.Delete(Filename) : goBFS = File.CreateText(Filename)
+                If File.Exists(Filename) = False Then bookWrite = File.CreateText(Filename) Else File.Delete(Filename) : bookWrite = File.CreateText(Filename)
 
                 Write_Book.filePreview.Text = bookFile.ToString
                 ' WriteLine adds one more CRLF after the type line.
-                goBFS.WriteLine(bookFile)
-                goBFS.Close()
+                bookWrite.WriteLine(bookFile)
+                bookWrite.Close()
                 loadVal = False
                 Write_Book.Load_Book((loadVal), (lLength), theType)
                 Me.Hide()
@@ -237,7 +237,7 @@ Public Class Book_Create
     ''' editor with that type's line limits.
     ''' </summary>
     Private Sub bookLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bookLoad.Click
-        Dim goBFSR As StreamReader
+        Dim bookRead As StreamReader
         Dim resultLoad As Windows.Forms.DialogResult = loadBook.ShowDialog
         Dim fileSearch As String
         Dim lLength, lMax As Integer
@@ -250,15 +250,15 @@ Public Class Book_Create
             ' D:\Games\MyBook\Data\Books, and removing "\MyBook\Data\Books" leaves D:\Games.
             fileSearch = Path.DirectorySeparatorChar & Path.Combine(bookName.Text, "Data", "Books")
             bookFolder.Text = Replace(bookFolder.Text, fileSearch, "")
-            goBFSR = File.OpenText(loadBook.FileName)
+            bookRead = File.OpenText(loadBook.FileName)
 
             ' Reads the lines in the order bookCreate_Click writes them. A book saved with no
             ' image loads a single space here.
-            bookNote.Text = goBFSR.ReadLine
-            bookTitle.Text = goBFSR.ReadLine
-            bookAuthor.Text = goBFSR.ReadLine
-            bookImage.Text = goBFSR.ReadLine
-            theType = goBFSR.ReadLine
+            bookNote.Text = bookRead.ReadLine
+            bookTitle.Text = bookRead.ReadLine
+            bookAuthor.Text = bookRead.ReadLine
+            bookImage.Text = bookRead.ReadLine
+            theType = bookRead.ReadLine
             ' If the type is not one of these three, lLength and lMax stay at 0.
             If theType = "Book" Then
                 typeBook_Click(sender, e)
@@ -304,7 +304,7 @@ Public Class Book_Create
             Write_Book.lineLength14.Text = "(" & lLength & ")"
 
 
-            goBFSR.Close()
+            bookRead.Close()
             loadVal = True
             Me.Hide()
             Write_Book.Load_Book((loadVal), (lLength), theType)

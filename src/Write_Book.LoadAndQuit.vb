@@ -89,8 +89,8 @@ Partial Public Class Write_Book
         Dim maxNum, add As Integer
         Dim maxPage As Boolean
         Dim bookName As String
-        Dim rWrite As System.IO.StreamReader
-        Dim rWrite2 As System.IO.StreamWriter
+        Dim bookRead As System.IO.StreamReader
+        Dim bookWrite As System.IO.StreamWriter
         Dim lineBack As System.Text.StringBuilder
         Dim message As String
         lineBack = New System.Text.StringBuilder()
@@ -141,15 +141,15 @@ Partial Public Class Write_Book
             End If
             ' The .book file must already exist here, or OpenText throws.
             bookName = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & "\Data\Books\" & Book_Create.bookName.Text & ".book"
-            rWrite = System.IO.File.OpenText(bookName)
-            message = rWrite.ReadToEnd()
-            rWrite.Close()
+            bookRead = System.IO.File.OpenText(bookName)
+            message = bookRead.ReadToEnd()
+            bookRead.Close()
             ' Rewriting the file this way leaves it with an extra cr followed by WriteLine's line
             ' terminator.
             lineBack.Insert(lineBack.Length, message & cr)
-            rWrite2 = System.IO.File.CreateText(bookName)
-            rWrite2.WriteLine(lineBack)
-            rWrite2.Close()
+            bookWrite = System.IO.File.CreateText(bookName)
+            bookWrite.WriteLine(lineBack)
+            bookWrite.Close()
             'One last save for those who didn't save and write it properly.
             Call bookSave_Click(Me, e)
             ' The instructions dialog is modal, so the application exits only after it is closed.
