@@ -421,7 +421,7 @@ Public Class Book_Create
     ''' <summary>
     ''' Clears the chosen image so another one can be picked.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage.Click
+    Private Sub removeImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeImage.Click
         bookImage.Text = Nothing
         imageBrowse.Enabled = True
         removeImage.Enabled = False
