@@ -5,7 +5,7 @@ Partial Public Class Write_Book
     'checking to see if its an image file
     Sub Check_Line08()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line08.Text.ToCharArray)
         ' Text shorter than three characters cannot start with "bi_", and reading Chars(2) on it
         ' would throw.
@@ -22,9 +22,9 @@ Partial Public Class Write_Book
                 ' Example: folder "F", book "Tale" and text "bi_map" give
                 ' F\Tale\Graphics\Pictures\Books\Tale\bi_map.png. The book name appears twice in
                 ' the path.
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line08.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line08.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage8.Enabled = True
                     Line08.Enabled = False
                     addImage8.Enabled = False
@@ -71,7 +71,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line09()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line09.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -80,9 +80,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line09.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line09.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage9.Enabled = True
                     Line09.Enabled = False
                     addImage9.Enabled = False
@@ -119,7 +119,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line10()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line10.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -128,9 +128,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line10.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line10.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage10.Enabled = True
                     Line10.Enabled = False
                     addImage10.Enabled = False
@@ -161,7 +161,7 @@ Partial Public Class Write_Book
     End Sub
     Sub Check_Line11()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line11.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -170,9 +170,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line11.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line11.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage11.Enabled = True
                     Line11.Enabled = False
                     addImage11.Enabled = False
@@ -199,7 +199,7 @@ Partial Public Class Write_Book
     End Sub
     Sub Check_Line12()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line12.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -208,9 +208,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line12.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line12.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage12.Enabled = True
                     Line12.Enabled = False
                     addImage12.Enabled = False
@@ -234,7 +234,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line13()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line13.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -243,9 +243,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line13.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line13.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage13.Enabled = True
                     Line13.Enabled = False
                     addImage13.Enabled = False
@@ -269,7 +269,7 @@ Partial Public Class Write_Book
     ''' </summary>
     Sub Check_Line14()
         Dim charSequence As New Text.StringBuilder
-        Dim bookName As String
+        Dim picFile As String
         Dim myText As New String(Line14.Text.ToCharArray)
         If Not myText.Length() < 3 Then
 
@@ -278,9 +278,9 @@ Partial Public Class Write_Book
             charSequence.Insert(charSequence.Length, myText.Chars(2))
 
             If charSequence.ToString = "bi_" Then
-                bookName = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line14.Text & ".png"
-                If IO.File.Exists(bookName) Then
-                    Dim myBitmap As New System.Drawing.Bitmap(bookName)
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line14.Text & ".png"
+                If IO.File.Exists(picFile) Then
+                    Dim myBitmap As New System.Drawing.Bitmap(picFile)
                     removeImage14.Enabled = True
                     Line14.Enabled = False
                     addImage14.Enabled = False

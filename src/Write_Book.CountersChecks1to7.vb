@@ -299,7 +299,7 @@ Partial Public Class Write_Book
         ' reaches. If the file is missing, the line is emptied. These methods only ever disable
         ' controls, so lines locked by an earlier, taller picture stay locked.
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         ' Works on a copy of the text taken once, so the checks below all see the same value.
         Dim source As String = New String(Line01.Text.ToCharArray)
@@ -315,14 +315,14 @@ Partial Public Class Write_Book
             ' The whole line text, prefix included, is the picture's file name without ".png".
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line01.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line01.Text & ".png"
                 ' Example: bookFolder "Work", bookName "Tale", line "bi_cat" gives
                 ' Work\Tale\Graphics\Pictures\Books\Tale\bi_cat.png. The book name appears twice
                 ' in the path.
-                If File.Exists(b) Then
+                If File.Exists(picFile) Then
                     ' New Bitmap raises an exception for a file that exists but is not a readable
                     ' image. Nothing in this method catches it, and the line stays as it was.
-                    imgPict = New Bitmap(b)
+                    imgPict = New Bitmap(picFile)
                     removeImage1.Enabled = True
                     addImage1.Enabled = False
                     Line01.Enabled = False
@@ -393,7 +393,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line02()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line02.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -404,10 +404,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line02.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line02.Text & ".png"
                 ' Path built as in Check_Line01, with Line02's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage2.Enabled = True
                     Line02.Enabled = False
                     addImage2.Enabled = False
@@ -471,7 +471,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line03()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line03.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -482,10 +482,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line03.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line03.Text & ".png"
                 ' Path built as in Check_Line01, with Line03's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage3.Enabled = True
                     Line03.Enabled = False
                     addImage3.Enabled = False
@@ -545,7 +545,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line04()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line04.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -556,10 +556,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line04.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line04.Text & ".png"
                 ' Path built as in Check_Line01, with Line04's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage4.Enabled = True
                     Line04.Enabled = False
                     addImage4.Enabled = False
@@ -615,7 +615,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line05()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line05.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -626,10 +626,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line05.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line05.Text & ".png"
                 ' Path built as in Check_Line01, with Line05's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage5.Enabled = True
                     Line05.Enabled = False
                     addImage5.Enabled = False
@@ -681,7 +681,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line06()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line06.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -692,10 +692,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line06.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line06.Text & ".png"
                 ' Path built as in Check_Line01, with Line06's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage6.Enabled = True
                     Line06.Enabled = False
                     addImage6.Enabled = False
@@ -743,7 +743,7 @@ Partial Public Class Write_Book
 
     Sub Check_Line07()
         Dim sb As New System.Text.StringBuilder
-        Dim b As String
+        Dim picFile As String
         Dim imgPict As Bitmap
         Dim source As String = New String(Line07.Text.ToCharArray)
         ' Guards Chars(2) on short texts.
@@ -754,10 +754,10 @@ Partial Public Class Write_Book
 
             If sb.ToString = "bi_" Then
                 'attach bookFolder to bookName with \
-                b = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line07.Text & ".png"
+                picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line07.Text & ".png"
                 ' Path built as in Check_Line01, with Line07's text as the file name.
-                If File.Exists(b) Then
-                    imgPict = New Bitmap(b)
+                If File.Exists(picFile) Then
+                    imgPict = New Bitmap(picFile)
                     removeImage7.Enabled = True
                     Line07.Enabled = False
                     addImage7.Enabled = False

@@ -34,7 +34,7 @@ Partial Public Class Write_Book
                                 Handles addImage1.Click
 
         Dim myImage As String
-        Dim myNewDirectory As String
+        Dim myNewFile As String
         Dim theExtension As String
         Dim getSize As Bitmap
 
@@ -83,14 +83,14 @@ Partial Public Class Write_Book
                         Line01.Text = ""
                         MsgBox("The Image you have selected is too Tall to be displayed - " & getSize.Height & " px")
                     Else
-                        myNewDirectory = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
+                        myNewFile = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
                                          "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\bi_" & _
                                           System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum & ".png"
                         ' Overwrite is on, so a file with the same name already in the book's
                         ' picture folder is replaced without asking. File.Copy does not create
                         ' folders, so the folder under bookFolder must already exist. The picked
                         ' source file stays where it is.
-                        System.IO.File.Copy(myImage, myNewDirectory, True)
+                        System.IO.File.Copy(myImage, myNewFile, True)
                         removeImage1.Enabled = True
                         ' The add button goes off and the remove button on, so a line holds at
                         ' most one picture at a time. Locking the text line also keeps the stored
@@ -283,7 +283,7 @@ Partial Public Class Write_Book
                                 Handles addImage2.Click
 
         Dim myImage As String
-        Dim myNewDirectory As String
+        Dim myNewFile As String
         Dim theExtension As String
         Dim getSize As Bitmap
 
@@ -315,10 +315,10 @@ Partial Public Class Write_Book
                         Line02.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & getSize.Height & " px")
                     Else
-                        myNewDirectory = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
+                        myNewFile = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
                                          "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\bi_" & _
                                         System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum & ".png"
-                        System.IO.File.Copy(myImage, myNewDirectory, True)
+                        System.IO.File.Copy(myImage, myNewFile, True)
                         removeImage2.Enabled = True
                         Line02.Enabled = False
                         addImage2.Enabled = False
@@ -475,7 +475,7 @@ Partial Public Class Write_Book
                                 Handles addImage3.Click
 
         Dim myImage As String
-        Dim myNewDirectory As String
+        Dim myNewFile As String
         Dim theExtension As String
         Dim getSize As Bitmap
 
@@ -506,10 +506,10 @@ Partial Public Class Write_Book
                         Line03.Text = ""
                         MsgBox("The Image you have selected is too large to be displayed - " & getSize.Height & " px")
                     Else
-                        myNewDirectory = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
+                        myNewFile = Book_Create.bookFolder.Text & "\" & Book_Create.bookName.Text & _
                                          "\Graphics\Pictures\Books\" & Book_Create.bookName.Text & "\bi_" & _
                                           System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum & ".png"
-                        System.IO.File.Copy(myImage, myNewDirectory, True)
+                        System.IO.File.Copy(myImage, myNewFile, True)
                         removeImage3.Enabled = True
                         Line03.Enabled = False
                         addImage3.Enabled = False

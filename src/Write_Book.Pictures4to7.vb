@@ -5,11 +5,11 @@ Partial Public Class Write_Book
         openImage.InitialDirectory = Application.StartupPath & "\PreFab\"
         picNum = picNum + 1
 
-        Dim whichImage As DialogResult
-        whichImage = openImage.ShowDialog()
+        Dim myResult As DialogResult
+        myResult = openImage.ShowDialog()
         Dim imageLoc As String
         Dim tmpExtn As String
-        If whichImage = Windows.Forms.DialogResult.OK Then
+        If myResult = Windows.Forms.DialogResult.OK Then
             tmpExtn = IO.Path.GetExtension(openImage.FileName)
             ' Only the extension is checked, without regard to case. The file content is first
             ' decoded by the Bitmap below, which throws if it is not a valid image.
@@ -17,8 +17,8 @@ Partial Public Class Write_Book
                 Show_Image.myPic.ImageLocation = openImage.FileName
                 ' The picture is previewed and must be confirmed before anything is named or
                 ' copied; any result other than OK leaves the line and the book folder untouched.
-                whichImage = Show_Image.ShowDialog()
-                If whichImage = Windows.Forms.DialogResult.OK Then
+                myResult = Show_Image.ShowDialog()
+                If myResult = Windows.Forms.DialogResult.OK Then
                     ' Clears the preview so the dialog does not keep showing this picture on its
                     ' next use.
                     Show_Image.myPic.ImageLocation = ""
@@ -186,16 +186,16 @@ Partial Public Class Write_Book
         openImage.InitialDirectory = Application.StartupPath & "\PreFab\"
         picNum = picNum + 1
 
-        Dim whichImage As DialogResult
-        whichImage = openImage.ShowDialog()
+        Dim myResult As DialogResult
+        myResult = openImage.ShowDialog()
         Dim imageLoc As String
         Dim tmpExtn As String
-        If whichImage = Windows.Forms.DialogResult.OK Then
+        If myResult = Windows.Forms.DialogResult.OK Then
             tmpExtn = IO.Path.GetExtension(openImage.FileName)
             If tmpExtn.ToLower = ".png" Then
                 Show_Image.myPic.ImageLocation = openImage.FileName
-                whichImage = Show_Image.ShowDialog()
-                If whichImage = Windows.Forms.DialogResult.OK Then
+                myResult = Show_Image.ShowDialog()
+                If myResult = Windows.Forms.DialogResult.OK Then
                     Show_Image.myPic.ImageLocation = ""
                     Line05.Text = "bi_" & IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
                     imageLoc = openImage.FileName
@@ -333,16 +333,16 @@ Partial Public Class Write_Book
         openImage.InitialDirectory = Application.StartupPath & "\PreFab\"
         picNum = picNum + 1
 
-        Dim whichImage As DialogResult
-        whichImage = openImage.ShowDialog()
+        Dim myResult As DialogResult
+        myResult = openImage.ShowDialog()
         Dim imageLoc As String
         Dim tmpExtn As String
-        If whichImage = Windows.Forms.DialogResult.OK Then
+        If myResult = Windows.Forms.DialogResult.OK Then
             tmpExtn = IO.Path.GetExtension(openImage.FileName)
             If tmpExtn.ToLower = ".png" Then
                 Show_Image.myPic.ImageLocation = openImage.FileName
-                whichImage = Show_Image.ShowDialog()
-                If whichImage = Windows.Forms.DialogResult.OK Then
+                myResult = Show_Image.ShowDialog()
+                If myResult = Windows.Forms.DialogResult.OK Then
                     Show_Image.myPic.ImageLocation = ""
                     ' This text is the copy's file name and is what removeImage6_Click uses to
                     ' find and delete it.
@@ -471,16 +471,16 @@ Partial Public Class Write_Book
         openImage.InitialDirectory = Application.StartupPath & "\PreFab\"
         picNum = picNum + 1
 
-        Dim whichImage As DialogResult
-        whichImage = openImage.ShowDialog()
+        Dim myResult As DialogResult
+        myResult = openImage.ShowDialog()
         Dim imageLoc As String
         Dim tmpExtn As String
-        If whichImage = Windows.Forms.DialogResult.OK Then
+        If myResult = Windows.Forms.DialogResult.OK Then
             tmpExtn = IO.Path.GetExtension(openImage.FileName)
             If tmpExtn.ToLower = ".png" Then
                 Show_Image.myPic.ImageLocation = openImage.FileName
-                whichImage = Show_Image.ShowDialog()
-                If whichImage = Windows.Forms.DialogResult.OK Then
+                myResult = Show_Image.ShowDialog()
+                If myResult = Windows.Forms.DialogResult.OK Then
                     Show_Image.myPic.ImageLocation = ""
                     ' This text is the copy's file name and is what removeImage7_Click uses to
                     ' find and delete it.

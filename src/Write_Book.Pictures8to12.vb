@@ -26,11 +26,11 @@ Partial Public Class Write_Book
                     ' by this text.
                     Line08.Text = "bi_" & System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
 
-                    Dim themeFolder As String = openImage.FileName
+                    Dim chosenFile As String = openImage.FileName
                     Dim myImage As System.Drawing.Bitmap
                     ' The Bitmap holds the chosen file open until the Dispose after the checks,
                     ' which runs on both the accepted and the rejected path.
-                    myImage = New Bitmap(themeFolder)
+                    myImage = New Bitmap(chosenFile)
 
                     ' If none of the three types is checked, maxWidth keeps the value from the
                     ' previous click; on the first click that is 0, so every picture is reported
@@ -183,9 +183,9 @@ Partial Public Class Write_Book
                     Show_Image.myPic.ImageLocation = ""
                     Line09.Text = "bi_" & System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
 
-                    Dim themeFolder As String = openImage.FileName
+                    Dim chosenFile As String = openImage.FileName
                     Dim myImage As System.Drawing.Bitmap
-                    myImage = New Bitmap(themeFolder)
+                    myImage = New Bitmap(chosenFile)
 
                     If Book_Create.typeBook.Checked = True Then
                         maxWidth = 200
@@ -304,9 +304,9 @@ Partial Public Class Write_Book
                     Show_Image.myPic.ImageLocation = ""
                     Line10.Text = "bi_" & System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
 
-                    Dim themeFolder As String = openImage.FileName
+                    Dim chosenFile As String = openImage.FileName
                     Dim myImage As System.Drawing.Bitmap
-                    myImage = New Bitmap(themeFolder)
+                    myImage = New Bitmap(chosenFile)
 
                     If Book_Create.typeBook.Checked = True Then
                         maxWidth = 200
@@ -417,9 +417,9 @@ Partial Public Class Write_Book
                     Show_Image.myPic.ImageLocation = ""
                     Line11.Text = "bi_" & System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
 
-                    Dim themeFolder As String = openImage.FileName
+                    Dim chosenFile As String = openImage.FileName
                     Dim myImage As System.Drawing.Bitmap
-                    myImage = New Bitmap(themeFolder)
+                    myImage = New Bitmap(chosenFile)
 
                     If Book_Create.typeBook.Checked = True Then
                         maxWidth = 200
@@ -520,9 +520,9 @@ Partial Public Class Write_Book
                     Show_Image.myPic.ImageLocation = ""
                     Line12.Text = "bi_" & System.IO.Path.GetFileNameWithoutExtension(openImage.FileName) & "_" & picNum
 
-                    Dim themeFolder As String = openImage.FileName
+                    Dim chosenFile As String = openImage.FileName
                     Dim myImage As System.Drawing.Bitmap
-                    myImage = New Bitmap(themeFolder)
+                    myImage = New Bitmap(chosenFile)
 
                     If Book_Create.typeBook.Checked = True Then
                         maxWidth = 200
