@@ -86,15 +86,15 @@ Partial Public Class Write_Book
 
     Private Sub quitApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles quitApp.Click
         Dim confirmQuit As System.Windows.Forms.DialogResult
-        Dim maxNum, add As Integer
-        Dim maxPage As Boolean
+        Dim emptyPage, pgSearch As Integer
+        Dim isEmpty As Boolean
         Dim bookName As String
         Dim bookRead As System.IO.StreamReader
         Dim bookWrite As System.IO.StreamWriter
         Dim lineBack As System.Text.StringBuilder
         Dim message As String
         lineBack = New System.Text.StringBuilder()
-        add = 1
+        pgSearch = 1
         warnQuit.TextBox1.Text = "Are you sure you are finished with this book?"
         confirmQuit = warnQuit.ShowDialog()
         If confirmQuit = Windows.Forms.DialogResult.OK Then
@@ -102,15 +102,15 @@ Partial Public Class Write_Book
                 ' The loop scans from page 1 for the first page whose fourteen slots are all
                 ' Nothing or "". It needs such a page before the array's upper bound, or the
                 ' indexing throws.
-                maxPage = bookArray(add, 0) = Nothing And bookArray(add, 1) = Nothing And bookArray(add, 2) = Nothing And bookArray(add, 3) = Nothing And bookArray(add, 4) = Nothing And bookArray(add, 5) = Nothing And bookArray(add, 6) = Nothing And bookArray(add, 7) = Nothing And bookArray(add, 8) = Nothing And bookArray(add, 9) = Nothing And bookArray(add, 10) = Nothing And bookArray(add, 11) = Nothing And bookArray(add, 12) = Nothing And bookArray(add, 13) = Nothing
-                If maxPage = True Then
-                    maxNum = add
+                isEmpty = bookArray(pgSearch, 0) = Nothing And bookArray(pgSearch, 1) = Nothing And bookArray(pgSearch, 2) = Nothing And bookArray(pgSearch, 3) = Nothing And bookArray(pgSearch, 4) = Nothing And bookArray(pgSearch, 5) = Nothing And bookArray(pgSearch, 6) = Nothing And bookArray(pgSearch, 7) = Nothing And bookArray(pgSearch, 8) = Nothing And bookArray(pgSearch, 9) = Nothing And bookArray(pgSearch, 10) = Nothing And bookArray(pgSearch, 11) = Nothing And bookArray(pgSearch, 12) = Nothing And bookArray(pgSearch, 13) = Nothing
+                If isEmpty = True Then
+                    emptyPage = pgSearch
                 End If
-                add = add + 1
-            Loop While maxNum <= 0
+                pgSearch = pgSearch + 1
+            Loop While emptyPage <= 0
             ' When the user is on that first unstored page and has typed into it, they are asked
             ' whether to keep it. The page is added before saving so the save includes it.
-            If myPage = maxNum Then
+            If myPage = emptyPage Then
                 If Line01.Text <> "" Or Line02.Text <> "" Or Line03.Text <> "" Or Line04.Text <> "" Or Line05.Text <> "" Or Line06.Text <> "" Or Line07.Text <> "" Or Line08.Text <> "" Or Line09.Text <> "" Or Line10.Text <> "" Or Line11.Text <> "" Or Line12.Text <> "" Or Line13.Text <> "" Or Line14.Text <> "" Then
                     confirmQuit = addText.ShowDialog()
                     If confirmQuit = Windows.Forms.DialogResult.OK Then

@@ -7,8 +7,8 @@ Partial Public Class Write_Book
         Dim previewBuilder As StringBuilder = New StringBuilder
         Dim myText As String
         Dim myEntry As String
-        Dim writePage As Integer
-        Dim lastPage As Integer
+        Dim pgSearch As Integer
+        Dim emptyPage As Integer
         Dim bookLine As IEnumerator
         Dim bookEntry As IEnumerator
         ' Blank lines get a single space because VB string comparison treats "" the same as
@@ -155,28 +155,28 @@ Partial Public Class Write_Book
         ' See if there are any pages after the current page
         Do
             ' Scanning from page 0, this stops at the first page index of 1 or more whose fourteen
-            ' cells are all unwritten, so lastPage is that index. For example, pages 1 to 3 stored
-            ' gives 4. An empty page 0 does not end the loop, since lastPage stays 0.
-            If bookArray(writePage, 0) = Nothing And _
-                bookArray(writePage, 1) = Nothing And _
-                bookArray(writePage, 2) = Nothing And _
-                bookArray(writePage, 3) = Nothing And _
-                bookArray(writePage, 4) = Nothing And _
-                bookArray(writePage, 5) = Nothing And _
-                bookArray(writePage, 6) = Nothing And _
-                bookArray(writePage, 7) = Nothing And _
-                bookArray(writePage, 8) = Nothing And _
-                bookArray(writePage, 9) = Nothing And _
-                bookArray(writePage, 10) = Nothing And _
-                bookArray(writePage, 11) = Nothing And _
-                bookArray(writePage, 12) = Nothing And _
-                bookArray(writePage, 13) = Nothing Then
-                lastPage = writePage
+            ' cells are all unwritten, so emptyPage is that index. For example, pages 1 to 3 stored
+            ' gives 4. An empty page 0 does not end the loop, since emptyPage stays 0.
+            If bookArray(pgSearch, 0) = Nothing And _
+                bookArray(pgSearch, 1) = Nothing And _
+                bookArray(pgSearch, 2) = Nothing And _
+                bookArray(pgSearch, 3) = Nothing And _
+                bookArray(pgSearch, 4) = Nothing And _
+                bookArray(pgSearch, 5) = Nothing And _
+                bookArray(pgSearch, 6) = Nothing And _
+                bookArray(pgSearch, 7) = Nothing And _
+                bookArray(pgSearch, 8) = Nothing And _
+                bookArray(pgSearch, 9) = Nothing And _
+                bookArray(pgSearch, 10) = Nothing And _
+                bookArray(pgSearch, 11) = Nothing And _
+                bookArray(pgSearch, 12) = Nothing And _
+                bookArray(pgSearch, 13) = Nothing Then
+                emptyPage = pgSearch
             End If
-            writePage = writePage + 1
-        Loop Until lastPage > 0
+            pgSearch = pgSearch + 1
+        Loop Until emptyPage > 0
         ' If a page does exist, then load up the info from the next page
-        If myPage < lastPage Then
+        If myPage < emptyPage Then
             ' The page moved to is already stored, so its lines are loaded for editing instead of
             ' staying blank.
             Line01.Text = bookArray(myPage, 0)
@@ -265,10 +265,10 @@ Partial Public Class Write_Book
     End Sub
     Private Sub prevPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles prevPage.Click
         ' Check to see if any pages exist after the current page
-        Dim nextPages As Integer
+        Dim emptyPage As Integer
         Dim pgSearch As Integer
-        Dim rpTell As DialogResult
-        ' Same scan as in addPage_Click: nextPages ends as the first unwritten page index of 1 or
+        Dim addResult As DialogResult
+        ' Same scan as in addPage_Click: emptyPage ends as the first unwritten page index of 1 or
         ' more.
         Do
             If bookArray(pgSearch, 0) = Nothing And _
@@ -285,12 +285,12 @@ Partial Public Class Write_Book
                 bookArray(pgSearch, 11) = Nothing And _
                 bookArray(pgSearch, 12) = Nothing And _
                 bookArray(pgSearch, 13) = Nothing Then
-                nextPages = pgSearch
+                emptyPage = pgSearch
             End If
             pgSearch = pgSearch + 1
-        Loop Until nextPages > 0
+        Loop Until emptyPage > 0
         ' Ask the user if they want to save the current page and create a new blank page
-        If myPage = nextPages Then
+        If myPage = emptyPage Then
             If Line01.Text <> "" _
              Or Line02.Text <> "" _
              Or Line03.Text <> "" _
@@ -305,8 +305,8 @@ Partial Public Class Write_Book
              Or Line12.Text <> "" _
              Or Line13.Text <> "" _
              Or Line14.Text <> "" Then
-                rpTell = addText.ShowDialog()
-                If rpTell = DialogResult.OK Then
+                addResult = addText.ShowDialog()
+                If addResult = DialogResult.OK Then
                     addPage_Click(Me, eventArgs)
                     ' addPage_Click stores the page and advances myPage by one. This takes back
                     ' that step so the decrement below lands on the page before the one just
@@ -356,10 +356,10 @@ Partial Public Class Write_Book
     End Sub
     Private Sub lastPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lastPage.Click
         Dim pgSearch As Integer
-        ' Starting at 1 means tempPg is the first unwritten page from 1 on, and the page before it
-        ' is the last stored one: pages 1 to 3 stored gives tempPg 4 and myPage 3.
+        ' Starting at 1 means emptyPage is the first unwritten page from 1 on, and the page before it
+        ' is the last stored one: pages 1 to 3 stored gives emptyPage 4 and myPage 3.
         pgSearch = 1
-        Dim tempPg As Integer
+        Dim emptyPage As Integer
         Do
             If bookArray(pgSearch, 0) = Nothing And _
                 bookArray(pgSearch, 1) = Nothing And _
@@ -375,11 +375,11 @@ Partial Public Class Write_Book
                 bookArray(pgSearch, 11) = Nothing And _
                 bookArray(pgSearch, 12) = Nothing And _
                 bookArray(pgSearch, 13) = Nothing Then
-                tempPg = pgSearch
+                emptyPage = pgSearch
             End If
             pgSearch = pgSearch + 1
-        Loop Until tempPg > 0
-        myPage = tempPg - 1
+        Loop Until emptyPage > 0
+        myPage = emptyPage - 1
         GroupBox1.Text = "Page #" & myPage
         Update_Buttons()
         If myPage > 1 Then
