@@ -39,7 +39,7 @@ Public Class Book_Create
             ' The name becomes both a folder name and the data file name, so spaces are replaced
             ' with underscores.
             nameCheck = nameName.IndexOf(" ", 0)
-            If nameCheck <> "-1" Then
+            If nameCheck <> -1 Then
                 MsgBox("You cannot have spaces in your file name, A '_' will replace your space.")
                 nameName = nameName.Replace(" ", "_")
                 bookFolder.Text = nameFolder
@@ -120,14 +120,14 @@ Public Class Book_Create
                 ' and lMax caps the line box. bookLoad_Click uses the same table, so change both
                 ' together.
                 If typeBook.Checked = True Then
-                    lLength = "34"
-                    lMax = "59"
+                    lLength = 34
+                    lMax = 59
                 ElseIf typeScroll.Checked = True Then
-                    lLength = "54"
-                    lMax = "95"
+                    lLength = 54
+                    lMax = 95
                 ElseIf typePaper.Checked = True Then
-                    lLength = "52"
-                    lMax = "95"
+                    lLength = 52
+                    lMax = 95
                 End If
 
                 Write_Book.Line01.MaxLength = lMax
@@ -213,7 +213,7 @@ Public Class Book_Create
                 bookWrite.WriteLine(bookFile)
                 bookWrite.Close()
                 loadVal = False
-                Write_Book.Load_Book((loadVal), (lLength), theType)
+                Write_Book.Load_Book(loadVal, lLength, theType)
                 Me.Hide()
             End If
         Else : bookFolder.BackColor = Color.Red
@@ -262,16 +262,16 @@ Public Class Book_Create
             ' If the type is not one of these three, lLength and lMax stay at 0.
             If theType = "Book" Then
                 typeBook_Click(sender, e)
-                lLength = "34"
-                lMax = "59"
+                lLength = 34
+                lMax = 59
             ElseIf theType = "Scroll" Then
                 typeScroll_Click(sender, e)
-                lLength = "54"
-                lMax = "95"
+                lLength = 54
+                lMax = 95
             ElseIf theType = "Paper" Then
                 typePaper_Click(sender, e)
-                lLength = "52"
-                lMax = "95"
+                lLength = 52
+                lMax = 95
             End If
 
             Write_Book.Line01.MaxLength = lMax
@@ -307,7 +307,7 @@ Public Class Book_Create
             bookRead.Close()
             loadVal = True
             Me.Hide()
-            Write_Book.Load_Book((loadVal), (lLength), theType)
+            Write_Book.Load_Book(loadVal, lLength, theType)
         Else : MsgBox("You must choose a '.book' file.")
         End If
     End Sub

@@ -70,7 +70,7 @@ Public Class Change_Book
             Dim fileName As String = Path.GetFileNameWithoutExtension(folder)
             Dim pos As Integer
             pos = fileName.IndexOf(" ", 0)
-            If Not pos = "-1" Then
+            If Not pos = -1 Then
                 MsgBox("You cannot have spaces in your file name, A '_' will replace your space.")
                 fileName = fileName.Replace(" ", "_")
                 bookFolder.Text = directName

@@ -66,10 +66,10 @@ Partial Public Class Write_Book
         End If
         Me.Show()
         'This populates the initial values for booksetup
-        bookMain(0, 0) = (Book_Create.bookNote.Text) ' line 0
-        bookMain(0, 1) = (Book_Create.bookTitle.Text) ' line 1
-        bookMain(0, 2) = (Book_Create.bookAuthor.Text) ' line 2
-        bookMain(0, 3) = (Book_Create.bookImage.Text) ' line 3
+        bookMain(0, 0) = Book_Create.bookNote.Text ' line 0
+        bookMain(0, 1) = Book_Create.bookTitle.Text ' line 1
+        bookMain(0, 2) = Book_Create.bookAuthor.Text ' line 2
+        bookMain(0, 3) = Book_Create.bookImage.Text ' line 3
         bookMain(0, 4) = theType ' line 4
         GroupBox1.Text = "Page #" & myPage 'Adds the # of the page to the label
 
