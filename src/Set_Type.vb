@@ -1,5 +1,5 @@
 Public Class Set_Type
-    Dim cr As String = vbCrLf 'carryig return
+    Dim cr As String = vbCrLf 'carriage return
     ''' <summary>
     ''' Copies the chosen type to Book_Create and disables its other two type buttons so the type
     ''' cannot be changed there.

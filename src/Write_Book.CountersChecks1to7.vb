@@ -314,7 +314,7 @@ Partial Public Class Write_Book
 
             ' The whole line text, prefix included, is the picture's file name without ".png".
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line01.Text & ".png"
                 ' Example: bookFolder "Work", bookName "Tale", line "bi_cat" gives
                 ' Work\Tale\Graphics\Pictures\Books\Tale\bi_cat.png. The book name appears twice
@@ -403,7 +403,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line02.Text & ".png"
                 ' Path built as in Check_Line01, with Line02's text as the file name.
                 If File.Exists(picFile) Then
@@ -481,7 +481,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line03.Text & ".png"
                 ' Path built as in Check_Line01, with Line03's text as the file name.
                 If File.Exists(picFile) Then
@@ -555,7 +555,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line04.Text & ".png"
                 ' Path built as in Check_Line01, with Line04's text as the file name.
                 If File.Exists(picFile) Then
@@ -625,7 +625,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line05.Text & ".png"
                 ' Path built as in Check_Line01, with Line05's text as the file name.
                 If File.Exists(picFile) Then
@@ -691,7 +691,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line06.Text & ".png"
                 ' Path built as in Check_Line01, with Line06's text as the file name.
                 If File.Exists(picFile) Then
@@ -753,7 +753,7 @@ Partial Public Class Write_Book
             sb.Insert(sb.Length, source.Chars(2))
 
             If sb.ToString = "bi_" Then
-                'attach bookFolder to bookName with \
+                'attach bookFolder to bookName with /
                 picFile = Book_Create.bookFolder.Text & "/" & Book_Create.bookName.Text & "/" & "Graphics/Pictures/Books/" & Book_Create.bookName.Text & "/" & Line07.Text & ".png"
                 ' Path built as in Check_Line01, with Line07's text as the file name.
                 If File.Exists(picFile) Then

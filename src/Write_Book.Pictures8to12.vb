@@ -64,7 +64,7 @@ Partial Public Class Write_Book
                         ' or the copy throws.
                         System.IO.File.Copy(source, dest, True)
 
-                        'Enable remove X and dirable Line 
+                        'Enable remove R and disable Line
                         removeImage8.Enabled = True
                         ' Disabling the line keeps its text, the stored file name, from being
                         ' edited while the picture is on it.
@@ -209,7 +209,7 @@ Partial Public Class Write_Book
 
                         System.IO.File.Copy(source, dest, True)
 
-                        'Enable remove X and dirable Line 
+                        'Enable remove R and disable Line
                         removeImage9.Enabled = True
                         Line09.Enabled = False
                         addImage9.Enabled = False
@@ -330,7 +330,7 @@ Partial Public Class Write_Book
 
                         System.IO.File.Copy(source, dest, True)
 
-                        'Enable remove X and dirable Line 
+                        'Enable remove R and disable Line
                         removeImage10.Enabled = True
                         Line10.Enabled = False
                         addImage10.Enabled = False
@@ -443,7 +443,7 @@ Partial Public Class Write_Book
 
                         System.IO.File.Copy(source, dest, True)
 
-                        'Enable remove X and dirable Line 
+                        'Enable remove R and disable Line
                         removeImage11.Enabled = True
                         Line11.Enabled = False
                         addImage11.Enabled = False
@@ -546,7 +546,7 @@ Partial Public Class Write_Book
 
                         System.IO.File.Copy(source, dest, True)
 
-                        'Enable remove X and dirable Line 
+                        'Enable remove R and disable Line
                         removeImage12.Enabled = True
                         Line12.Enabled = False
                         addImage12.Enabled = False
