@@ -106,7 +106,7 @@ Public Class Book_Create
     Private Sub bookCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bookCreate.Click
         Dim bookFile As StringBuilder = New StringBuilder
         Dim bookWrite As StreamWriter
-        Dim iTo, bookTo, bookFrom, Filename As String
+        Dim newFolder, bookTo, bookFrom, Filename As String
         Dim lLength, lMax As Integer
         Dim dResult As DialogResult
 
@@ -161,26 +161,26 @@ Public Class Book_Create
 
 
                 'Level 1 Directory
-                iTo = bookFolder.Text & "\" & bookName.Text
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = bookFolder.Text & "\" & bookName.Text
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 1b Data directory
-                iTo = iTo & "\Data"
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = newFolder & "\Data"
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 2 Data directory
-                iTo = iTo & "\Books"
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = newFolder & "\Books"
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 1 Graphics directory
-                iTo = bookFolder.Text & "\" & bookName.Text & "\Graphics"
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = bookFolder.Text & "\" & bookName.Text & "\Graphics"
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 1b Pictures directory
-                iTo = iTo & "\Pictures"
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = newFolder & "\Pictures"
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 2 Pictures directory
-                iTo = iTo & "\Books"
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = newFolder & "\Books"
+                My.Computer.FileSystem.CreateDirectory(newFolder)
                 'Level 3 Pictures folder
-                iTo = iTo & "\" & bookName.Text
-                My.Computer.FileSystem.CreateDirectory(iTo)
+                newFolder = newFolder & "\" & bookName.Text
+                My.Computer.FileSystem.CreateDirectory(newFolder)
 
 
                 ' The data file has five CRLF-ended lines: note, title, author, image, type.

@@ -34,11 +34,11 @@ Public Class Change_Book
                     File.Delete(bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & bookName.Text & "\" & Book_Create.bookImage.Text & ".png")
                 End If
                 If Not bookImage.Text = "" Then
-                    Dim fileCheck As String = bookImage.Text
+                    Dim bookFrom As String = bookImage.Text
                     ' The copy gets a "bi_" prefix. For example, "C:\art\cover.png" is saved as
                     ' "bi_cover.png", and Book_Create gets "bi_cover".
-                    Dim moveFile As String = bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & bookName.Text & "\bi_" & Path.GetFileName(bookImage.Text)
-                    File.Copy(fileCheck, moveFile, True)
+                    Dim bookTo As String = bookFolder.Text & "\" & bookName.Text & "\Graphics\Pictures\Books\" & bookName.Text & "\bi_" & Path.GetFileName(bookImage.Text)
+                    File.Copy(bookFrom, bookTo, True)
                     Book_Create.bookImage.Text = "bi_" & Path.GetFileNameWithoutExtension(bookImage.Text)
                 Else
                     Book_Create.bookImage.Text = " "
@@ -63,11 +63,11 @@ Public Class Change_Book
     Private Sub changeFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changeFolder.Click
         Dim result As DialogResult = saveBook.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
-            Dim folder As String = saveBook.FileName
-            Dim directName As String = Path.GetDirectoryName(folder)
+            Dim nameFile As String = saveBook.FileName
+            Dim directName As String = Path.GetDirectoryName(nameFile)
             ' bookName becomes the folder name, picture subfolder name and ".book" file name. For
             ' example, "My Book" becomes "My_Book".
-            Dim fileName As String = Path.GetFileNameWithoutExtension(folder)
+            Dim fileName As String = Path.GetFileNameWithoutExtension(nameFile)
             Dim pos As Integer
             pos = fileName.IndexOf(" ", 0)
             If Not pos = -1 Then
