@@ -6,7 +6,7 @@ Partial Public Class Write_Book
     Sub Check_Line08()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line08.Text.ToCharArray)
+        Dim myText As String = Line08.Text
         ' Text shorter than three characters cannot start with "bi_", and reading Chars(2) on it
         ' would throw.
         If Not myText.Length() < 3 Then
@@ -72,7 +72,7 @@ Partial Public Class Write_Book
     Sub Check_Line09()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line09.Text.ToCharArray)
+        Dim myText As String = Line09.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))
@@ -120,7 +120,7 @@ Partial Public Class Write_Book
     Sub Check_Line10()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line10.Text.ToCharArray)
+        Dim myText As String = Line10.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))
@@ -162,7 +162,7 @@ Partial Public Class Write_Book
     Sub Check_Line11()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line11.Text.ToCharArray)
+        Dim myText As String = Line11.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))
@@ -200,7 +200,7 @@ Partial Public Class Write_Book
     Sub Check_Line12()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line12.Text.ToCharArray)
+        Dim myText As String = Line12.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))
@@ -235,7 +235,7 @@ Partial Public Class Write_Book
     Sub Check_Line13()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line13.Text.ToCharArray)
+        Dim myText As String = Line13.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))
@@ -270,7 +270,7 @@ Partial Public Class Write_Book
     Sub Check_Line14()
         Dim charSequence As New Text.StringBuilder
         Dim picFile As String
-        Dim myText As New String(Line14.Text.ToCharArray)
+        Dim myText As String = Line14.Text
         If Not myText.Length() < 3 Then
 
             charSequence.Insert(charSequence.Length, myText.Chars(0))

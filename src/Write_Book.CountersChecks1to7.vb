@@ -301,8 +301,8 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        ' Works on a copy of the text taken once, so the checks below all see the same value.
-        Dim source As String = New String(Line01.Text.ToCharArray)
+        ' Works on the text taken once, so the checks below all see the same value.
+        Dim source As String = Line01.Text
         ' Texts shorter than three characters cannot carry the prefix, and Chars(2) would throw on
         ' them.
         If source.Length >= 3 Then
@@ -395,7 +395,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line02.Text.ToCharArray)
+        Dim source As String = Line02.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
@@ -473,7 +473,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line03.Text.ToCharArray)
+        Dim source As String = Line03.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
@@ -547,7 +547,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line04.Text.ToCharArray)
+        Dim source As String = Line04.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
@@ -617,7 +617,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line05.Text.ToCharArray)
+        Dim source As String = Line05.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
@@ -683,7 +683,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line06.Text.ToCharArray)
+        Dim source As String = Line06.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
@@ -745,7 +745,7 @@ Partial Public Class Write_Book
         Dim sb As New System.Text.StringBuilder
         Dim picFile As String
         Dim imgPict As Bitmap
-        Dim source As String = New String(Line07.Text.ToCharArray)
+        Dim source As String = Line07.Text
         ' Guards Chars(2) on short texts.
         If source.Length >= 3 Then
             sb.Insert(sb.Length, source.Chars(0))
